@@ -1,0 +1,4 @@
+Partial Class Option_Form
+    Inherits System.Windows.Forms.Form
+
+End Class
