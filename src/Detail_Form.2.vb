@@ -22,7 +22,7 @@ Partial Public Class Detail_Form
         End If
     End Sub
 
-    Private Sub Detail_Form_Load(sender As Object, e As EventArgs)
+    Private Sub Detail_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The province list must be bound before loading, because AutoSetAddress matches against
         ' its items. A TargetID of 0 or below is treated as a new record.
         cmbSido.DataSource = dbManager.GetSidoList("")

@@ -87,7 +87,7 @@ Partial Public Class Option_Form
 
     '메뉴얼
     Private Sub Btn_Manual_Click(sender As Object, e As EventArgs) Handles Btn_Manual.Click
-        Dim pdfUrl As String = "http://203.0.113.10/ZENLENO_Manual.pdf"
+        Dim pdfUrl As String = If(System.Configuration.ConfigurationManager.AppSettings("ManualUrl"), "http://203.0.113.10/ZENLENO_Manual.pdf")
 
         Dim psi As New ProcessStartInfo()
         psi.FileName = pdfUrl
@@ -96,7 +96,7 @@ Partial Public Class Option_Form
     End Sub
 
     '폼로드
-    Private Async Sub Option_Form_Load(sender As Object, e As EventArgs)
+    Private Async Sub Option_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' UI 로드 (기존 변수 -> 컨트롤)
         LoadUIFromVariables()
 
@@ -132,7 +132,7 @@ Partial Public Class Option_Form
                 '사용자가 입력한 파일의 전체 경로(이름 포함)를 선택 경로에 할당
                 Dim savePath As String = saveFileDialog1.FileName
 
-                Dim downloadUrl As String = "http://203.0.113.10/입력엑셀.xlsx"
+                Dim downloadUrl As String = If(System.Configuration.ConfigurationManager.AppSettings("ExcelTemplateUrl"), "http://203.0.113.10/입력엑셀.xlsx")
 
                 Try
                     Me.Btn_DL_Excel.Enabled = False

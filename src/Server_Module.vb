@@ -6,7 +6,7 @@ Module Server_Module
 
     ' [설정 변수]
     ' 서버주소
-    Public 서버주소 As String = "https://www.license-server.example"
+    Public 서버주소 As String = If(System.Configuration.ConfigurationManager.AppSettings("LicenseServer"), "https://www.license-server.example")
 
     ''' <summary>
     ''' An empty token means not logged in. SendStatus then fails without a request, and SendLogOut

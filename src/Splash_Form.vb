@@ -28,7 +28,7 @@ Public Class Splash_Form
                 LB_Status.Text = "DB 환경 구성을 위해 서버 파일을 다운로드 중입니다... (0%)"
                 ProgressBar1.Style = ProgressBarStyle.Blocks
 
-                Dim downloadUrl As String = "http://203.0.113.20/zenleno/DB.zip"
+                Dim downloadUrl As String = If(System.Configuration.ConfigurationManager.AppSettings("DBZipUrl"), "http://203.0.113.20/zenleno/DB.zip")
 
                 Using wc As New WebClient()
                     AddHandler wc.DownloadProgressChanged, Sub(s, eArgs)

@@ -80,10 +80,10 @@ Partial Public Class Temp_Form
                                     If 검색등록 IsNot Nothing AndAlso 검색등록.Count > 0 Then
                                         For Each item In validList
                                             ' Like treats the stored values as patterns, so *, ?,
-                                            ' # and [ ] in them act as wildcards. Apart and Floor
+                                            ' # and [ ] in them act as wildcards. ComplexName and Floor
                                             ' are compared exactly. Any match marks the listing as
                                             ' not new.
-                                            Dim oldResult = 검색등록.FirstOrDefault(Function(x) (item.Building Like x.Building) AndAlso x.Apart = item.Apart AndAlso (item.Ptype Like x.Ptype) AndAlso x.Floor = item.Floor AndAlso (item.Direction Like x.Direction) AndAlso (item.Area Like x.Area) AndAlso (item.Customer Like x.Customer))
+                                            Dim oldResult = 검색등록.FirstOrDefault(Function(x) (item.Building Like x.Building) AndAlso x.ComplexName = item.ComplexName AndAlso (item.PropertyType Like x.PropertyType) AndAlso x.Floor = item.Floor AndAlso (item.Direction Like x.Direction) AndAlso (item.SupplyArea Like x.SupplyArea) AndAlso (item.First_Agent Like x.First_Agent))
                                             If oldResult IsNot Nothing Then
 
                                             Else
