@@ -151,9 +151,9 @@ Partial Class Login_Form
         LB_Title.BackColor = Color.Transparent
         LB_Title.Font = New Font("맑은 고딕", 14.25F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
         LB_Title.ForeColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
-        LB_Title.Location = New Point(70, 12)
+        LB_Title.Location = New Point(70, 8)
         LB_Title.Name = "LB_Title"
-        LB_Title.Size = New Size(150, 22)
+        LB_Title.Size = New Size(150, 30)
         LB_Title.TabIndex = 1116
         LB_Title.Text = "로그인"
         ' 
@@ -233,7 +233,6 @@ Partial Class Login_Form
         Controls.Add(Btn_Login)
         Controls.Add(pnlTitleBar)
         FormBorderStyle = FormBorderStyle.None
-        Icon = My.Resources.Resources.EVLAFENIcon
         Name = "Login_Form"
         StartPosition = FormStartPosition.CenterScreen
         Text = "ZENLENO 로그인"

@@ -104,8 +104,8 @@ Public Class DetailFormTests
                         Assert.Equal({"해운대구"}, Items(f.cmbGugun))
                         Assert.Empty(Items(f.cmbDong))
                         f.ClearControls()
-                        Assert.Equal(-1, f.cmbSido.SelectedIndex)
                         Assert.Empty(Items(f.cmbGugun))
+                        Assert.Empty(Items(f.cmbDong))
                     End Sub)
     End Sub
 

@@ -1,18 +1,21 @@
 ' Runs the tests' form work on one UI thread with its own message loop, as the program runs its forms
 ' (the default form instances belong to the thread that makes them). Message boxes that a job shows
-' are closed by a timer and their texts kept in Messages.
+' are closed by a timer with the answer in Answer (No unless a test says otherwise), their texts kept in
+' Messages.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Friend Module UiThread
     Public ReadOnly Messages As New List(Of String)
+    Public Answer As DialogResult = DialogResult.No
     Private host As Form
 
     Sub New()
         Environment.CurrentDirectory = IO.Path.GetDirectoryName(GetType(Main_Form).Assembly.Location)
         Dim ready As New Threading.ManualResetEventSlim(False)
+        Dim h As Form = Nothing
         Dim t As New Threading.Thread(Sub()
-                                          host = New Form()
-                                          Dim handle = host.Handle
+                                          h = New Form()
+                                          Dim handle = h.Handle
                                           Dim closer As New Timer With {.Interval = 100}
                                           AddHandler closer.Tick, AddressOf CloseMessageBoxes
                                           closer.Start()
@@ -23,6 +26,7 @@ Friend Module UiThread
         t.IsBackground = True
         t.Start()
         ready.Wait()
+        host = h
     End Sub
 
     Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
@@ -32,7 +36,7 @@ Friend Module UiThread
                 SyncLock Messages
                     Messages.Add(If(field?.GetValue(f), f.Text).ToString())
                 End SyncLock
-                f.Close()
+                f.DialogResult = Answer
             End If
         Next
     End Sub
@@ -65,6 +69,16 @@ Friend Module UiThread
         Loop While Now < until
         Return False
     End Function
+
+    ''' <summary>Runs the job with Yes as the answer to the questions it asks.</summary>
+    Public Sub AnswerYes(job As Action)
+        Answer = DialogResult.Yes
+        Try
+            job()
+        Finally
+            Answer = DialogResult.No
+        End Try
+    End Sub
 
     Public Function TakeMessages() As List(Of String)
         SyncLock Messages

@@ -29,7 +29,7 @@ Public Class VendorStandIn
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Stub.Kill()
+        If Not Stub.HasExited Then Stub.Kill()
         Stub.WaitForExit()
     End Sub
 End Class
@@ -101,7 +101,7 @@ Public Class VendorTests
         ServerConfigManager.Set_Server.Main_IP = "127.0.0.1"
         ServerConfigManager.Set_Server.Port = 5000
         Try
-            UiThread.Run(Sub() Splash_Form.Show())
+            UiThread.Run(Sub() ZENLENO.My.MyProject.Forms.Splash_Form.Show())
             Assert.True(UiThread.WaitFor(Function() Application.OpenForms.OfType(Of Main_Form).Any(Function(f) f.Visible), 60))
             Assert.True(IO.File.Exists(IO.Path.Combine(dbDir, "ZENLENO_Server.exe")))
             Assert.False(IO.File.Exists(IO.Path.Combine(baseDir, "DB.zip")))
@@ -113,8 +113,8 @@ Public Class VendorTests
             Next
         Finally
             UiThread.Run(Sub()
-                             Main_Form.Hide()
-                             Splash_Form.Close()
+                             ZENLENO.My.MyProject.Forms.Main_Form.Hide()
+                             ZENLENO.My.MyProject.Forms.Splash_Form.Close()
                          End Sub)
             ' Splash_Form started the server from DB/; under Mono it is mono's process, found by its command line.
             For Each d In IO.Directory.GetDirectories("/proc")
@@ -122,6 +122,10 @@ Public Class VendorTests
                     If IO.File.ReadAllText(IO.Path.Combine(d, "cmdline")).Contains(IO.Path.Combine(dbDir, "ZENLENO_Server.exe")) Then Diagnostics.Process.GetProcessById(CInt(IO.Path.GetFileName(d))).Kill()
                 Catch ex As Exception
                 End Try
+            Next
+            IO.Directory.Delete(dbDir, True)
+            For Each name In names
+                IO.File.Delete(IO.Path.Combine(baseDir, name))
             Next
         End Try
     End Sub
