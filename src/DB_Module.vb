@@ -134,38 +134,28 @@ Module DB_Module
 
     Public Sub LoadRealData(type As String, complex As String, pyeong As String)
         Dim grid As DataGridView = Main_Form.ResultDataGrid
-        grid.SuspendLayout()
-        grid.DataSource = dbManager.GetPropertiesByFilter(type, complex, pyeong)
-
-        ' 35개 컬럼 외(ID 포함)는 숨김. ID는 더블클릭에서 읽음
-        For Each col As DataGridViewColumn In grid.Columns
-            col.Visible = False
-        Next
+        SetColumns(grid, ListColumns)
+        ' ID는 숨김 (더블클릭에서 읽음)
+        grid.Columns.Add(New DataGridViewTextBoxColumn With {.Name = "ID", .DataPropertyName = "ID", .Visible = False})
         For i As Integer = 0 To 34
-            If grid.Columns.Contains(ListColumns(i, 0)) Then
-                With grid.Columns(ListColumns(i, 0))
-                    .HeaderText = ListColumns(i, 1)
-                    .DisplayIndex = i
-                    .Visible = CheckHeader(i).Active
-                End With
-            End If
+            grid.Columns(i).Visible = CheckHeader(i).Active
         Next
-        GridStyle(grid)
-        grid.ResumeLayout()
+        grid.DataSource = dbManager.GetPropertiesByFilter(type, complex, pyeong)
     End Sub
 
-    Private Sub GridStyle(grid As DataGridView)
-        With grid
-            .DefaultCellStyle.Font = New Font(Set_Option.ListFont, Set_Option.ListFontSize, FontStyle.Regular)
-            .ColumnHeadersDefaultCellStyle.Font = New Font(Set_Option.ListFont, Set_Option.ListFontSize, FontStyle.Bold)
-            .ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-            .ColumnHeadersHeight = 35
-            .ReadOnly = True
-            .SelectionMode = DataGridViewSelectionMode.FullRowSelect
-            .RowHeadersVisible = False
-            .AllowUserToAddRows = False
-        End With
+    ' 컬럼을 배열 순서대로 새로 만든다 (DisplayIndex 재배치는 Mono에서 순서가 어긋남), 목록 글꼴 적용
+    Private Sub SetColumns(grid As DataGridView, cols As String(,))
+        grid.AutoGenerateColumns = False
+        grid.Columns.Clear()
+        For i As Integer = 0 To cols.GetUpperBound(0)
+            Dim col As DataGridViewColumn = If(cols(i, 0) = "NatchingImage", New DataGridViewImageColumn, CType(New DataGridViewTextBoxColumn, DataGridViewColumn))
+            col.Name = cols(i, 0)
+            col.DataPropertyName = cols(i, 0)
+            col.HeaderText = cols(i, 1)
+            grid.Columns.Add(col)
+        Next
+        grid.DefaultCellStyle.Font = New Font(Set_Option.ListFont, Set_Option.ListFontSize, FontStyle.Regular)
+        grid.ColumnHeadersDefaultCellStyle.Font = New Font(Set_Option.ListFont, Set_Option.ListFontSize, FontStyle.Bold)
     End Sub
 #End Region
 
@@ -231,8 +221,8 @@ Module DB_Module
                                                                   Dim k = Array.IndexOf({"동", "거래유형", "층", "중개사"}, searchType)
                                                                   Return If(k < 0, v, {v(k)}).Any(Function(s) If(s, "").Contains(searchText))
                                                               End Function).ToList()
-        Temp_Form.ResultDataGrid.DataSource = list
         ApplyGridDesign()
+        Temp_Form.ResultDataGrid.DataSource = list
         Temp_Form.TX_Total.Text = list.Count
         Temp_Form.TX_Total1.Text = list.Where(Function(x) x.Trade_Type = "매매").Count
         Temp_Form.TX_Total2.Text = list.Where(Function(x) x.Trade_Type = "전세").Count
@@ -240,21 +230,9 @@ Module DB_Module
     End Sub
 
     Public Sub ApplyGridDesign()
-        Dim grid As DataGridView = Temp_Form.ResultDataGrid
-        For Each col As DataGridViewColumn In grid.Columns
-            col.Visible = False
-        Next
-        For i As Integer = 0 To ADColumns.GetUpperBound(0)
-            If grid.Columns.Contains(ADColumns(i, 0)) Then
-                With grid.Columns(ADColumns(i, 0))
-                    .HeaderText = ADColumns(i, 1)
-                    .DisplayIndex = i
-                    .Visible = True
-                    .Width = If(i < 2, 45, 90)
-                End With
-            End If
-        Next
-        GridStyle(grid)
+        SetColumns(Temp_Form.ResultDataGrid, ADColumns)
+        Temp_Form.ResultDataGrid.Columns(0).Width = 45
+        Temp_Form.ResultDataGrid.Columns(1).Width = 45
     End Sub
 
     ' 매칭 규칙: 광고의 동(Building)과 매물의 동(Dong) 숫자가 같고, 광고 층("5/15"의 앞)과 매물 층 숫자가 같으며,

@@ -70,7 +70,7 @@ Public Class DbModuleTests
                          Assert.Equal(3, f.ResultDataGrid.Rows.Count)
                          Assert.Equal({"3", "1", "1", "1"}, {f.TX_Total.Text, f.TX_Total1.Text, f.TX_Total2.Text, f.TX_Total3.Text})
                          Assert.True(f.ResultDataGrid.Columns("NatchingImage").Visible)
-                         Assert.False(f.ResultDataGrid.Columns("GroupID").Visible)
+                         Assert.False(f.ResultDataGrid.Columns.Contains("GroupID"))
                          LoadRealEstateData("DB목록", "동", "101")
                          Assert.Equal({"2", "1", "1", "0"}, {f.TX_Total.Text, f.TX_Total1.Text, f.TX_Total2.Text, f.TX_Total3.Text})
                          LoadRealEstateData("DB목록", "중개사", "가중개")
