@@ -129,6 +129,7 @@ Partial Public Class Temp_Form
 
         Catch ex As Exception
             MessageBox.Show("WebView2 초기화 실패: " & ex.Message, "오류", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Web_Browser.Visible = False
         End Try
 
 

@@ -1,7 +1,6 @@
 /* Stand-in for the Windows DLL calls that Mono lacks: Gdi32 CreateRoundRectRgn (FormEllipse) builds
    the rounded region through libgdiplus, whose region handle Mono's Region.FromHrgn accepts; user32
-   ReleaseCapture and SendMessageA (title-bar drag) and BeginPaint and EndPaint (the WebView2 control's
-   paint) do nothing and return 0. App.config maps these
+   ReleaseCapture and SendMessageA (title-bar drag) do nothing and return 0. App.config maps these
    DLLs here for non-Windows only, so Windows keeps the real ones. */
 typedef void *GpPath;
 typedef void *GpRegion;
@@ -30,7 +29,3 @@ void *CreateRoundRectRgn(int left, int top, int right, int bottom, int ellipseWi
 int ReleaseCapture(void) { return 0; }
 
 int SendMessageA(void *hWnd, int msg, int wParam, int lParam) { return 0; }
-
-void *BeginPaint(void *hWnd, void *paintStruct) { return 0; }
-
-int EndPaint(void *hWnd, void *paintStruct) { return 0; }
