@@ -16,13 +16,6 @@ Public Class ClientFormTests
         UiThread.TakeMessages()
     End Sub
 
-    ' The program's default form instances (My.Forms of the UI thread).
-    Private Shared ReadOnly Property Forms As Global.ZENLENO.My.MyProject.MyForms
-        Get
-            Return Global.ZENLENO.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>Calls a protected On... method of a control (a click, a key, a mouse press, a cell double-click).</summary>
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
         Dim t = c.GetType()
@@ -30,10 +23,6 @@ Public Class ClientFormTests
             t = t.BaseType
         Loop
         t.GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.DeclaredOnly).Invoke(c, {e})
-    End Sub
-
-    Private Shared Sub Click(c As Control)
-        Raise(c, "OnClick", EventArgs.Empty)
     End Sub
 
     Private Function AddClient(type As String, name As String, phone As String, Optional favorite As String = "N", Optional manager As String = "") As Integer

@@ -12,10 +12,6 @@ Public Class DetailFormTests
         UiThread.TakeMessages()
     End Sub
 
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Items(cb As ComboBox) As String()
         Return cb.Items.Cast(Of Object).Select(Function(o) cb.GetItemText(o)).ToArray()
     End Function

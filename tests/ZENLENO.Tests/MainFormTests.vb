@@ -12,17 +12,6 @@ Public Class MainFormTests
         UiThread.TakeMessages()
     End Sub
 
-    ' The program's default form instances (My.Forms of the UI thread).
-    Private Shared ReadOnly Property Forms As Global.ZENLENO.My.MyProject.MyForms
-        Get
-            Return Global.ZENLENO.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub Add(type As String, complex As String, pyeong As String)
         dbManager.InsertProperty(New PropertyModel With {.PropertyType = type, .ComplexName = complex, .Pyeong = pyeong, .Converted4Percent = "4%"})
     End Sub

@@ -30,19 +30,8 @@ Public Class OptionFormTests
         IO.File.Delete(serverFile)
     End Sub
 
-    ' The program's default form instances (My.Forms of the UI thread).
-    Private Shared ReadOnly Property Forms As Global.ZENLENO.My.MyProject.MyForms
-        Get
-            Return Global.ZENLENO.My.MyProject.Forms
-        End Get
-    End Property
-
     Private Shared Sub CallPrivate(target As Object, name As String)
         target.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, Nothing)
-    End Sub
-
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
     Private Shared Sub AddSampleData()

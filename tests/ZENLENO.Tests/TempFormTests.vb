@@ -17,12 +17,6 @@ Public Class TempFormTests
                      End Sub)
     End Sub
 
-    Private Shared ReadOnly Property Forms As Global.ZENLENO.My.MyProject.MyForms
-        Get
-            Return Global.ZENLENO.My.MyProject.Forms
-        End Get
-    End Property
-
     Private Shared Function Detail(price As String, agent As String, Optional isNew As Boolean = False) As RealEstateDetailModel
         Return New RealEstateDetailModel With {.Price = price, .badgeType = "일반", .ConfirmDate = "25.12.01", .AgentName = agent, .SiteName = "네이버", .IsNewAd = isNew}
     End Function

@@ -41,6 +41,18 @@ Friend Module UiThread
         Next
     End Sub
 
+    ' The program's default form instances (My.Forms of the UI thread).
+    Public ReadOnly Property Forms As Global.ZENLENO.My.MyProject.MyForms
+        Get
+            Return Global.ZENLENO.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Clicks a control as a user does (its OnClick), also one that has no PerformClick.</summary>
+    Public Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
     Public Sub Run(action As Action)
         Dim err As Exception = Nothing
