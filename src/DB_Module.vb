@@ -296,8 +296,7 @@ Module DB_Module
 #End Region
 
     Public Function GetLocalIPAddress() As String
-        Dim ip = System.Net.Dns.GetHostAddresses(System.Net.Dns.GetHostName()).FirstOrDefault(Function(a) a.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork AndAlso Not System.Net.IPAddress.IsLoopback(a))
-        Return If(ip?.ToString(), "확인 실패")
+        Return Server_Module.GetLocalIP()
     End Function
 
     Public Async Function GetPublicIPAddress() As Task(Of String)
