@@ -51,18 +51,23 @@ Partial Public Class Detail_Form
             ' 주소 분리 필드(AddressC)가 비어있을 경우에만 분리 함수 실행
             If p.AddressC = "" Then
                 ' This branch only runs when AddressC is empty; a Nothing value also compares
-                ' equal to "" in VB. When AddressC has a value, none of the address combos or
-                ' TX_DetailAD are set during load.
+                ' equal to "" in VB. When AddressC has a value, the combos and TX_DetailAD are
+                ' set from the split fields instead.
                 cmbSido.DataSource = dbManager.GetSidoList("")
                 ' Pending window messages, including user clicks, are processed here before the
                 ' address is matched.
                 Application.DoEvents() ' ComboBox 리스트 업데이트 대기
                 ' 분리된 주소(AddressC)가 없으므로, 미분류 주소(AddressOld)를 사용합니다.
-                If p.AddressOld = "" Then
+                If Trim(p.AddressOld) = "" Then
                     cmbSido.SelectedIndex = -1
                 Else
                     AutoSetAddress(p.AddressOld)
                 End If
+            Else
+                SetComboBoxText(cmbSido, p.AddressC)
+                SetComboBoxText(cmbGugun, p.AddressG)
+                SetComboBoxText(cmbDong, p.AddressD)
+                TX_DetailAD.Text = p.AddressDetail
             End If
 
             ' 2. 물건 정보
@@ -159,7 +164,7 @@ Partial Public Class Detail_Form
             TX_Adfloor.Text = p.Adfloor
             TX_AgencyGroup.Text = p.AgencyGroup
             TX_Alramexp.Text = p.Alramexp
-            TX_ADMemo.Text = p.OwnerMemo
+            TX_ADMemo.Text = p.ADMemo
 
             ' 7. 환산 계산
             Dim percent As Double
@@ -236,8 +241,8 @@ Partial Public Class Detail_Form
         ' 주소 필드 매핑
         updatedProperty.AddressOld = cmbSido.Text.Trim & " " & cmbGugun.Text.Trim & " " & cmbDong.Text.Trim & " " & TX_DetailAD.Text.Trim()
         updatedProperty.AddressNew = TX_AddressNew.Text.Trim() ' 신주소
-        ' Once AddressC is non-empty, LoadPropertyData no longer rebuilds the address combos from
-        ' AddressOld.
+        ' Once AddressC is non-empty, LoadPropertyData fills the address combos from these split
+        ' fields instead of AddressOld.
         updatedProperty.AddressC = cmbSido.Text.Trim()
         updatedProperty.AddressG = cmbGugun.Text.Trim()
         updatedProperty.AddressD = cmbDong.Text.Trim()

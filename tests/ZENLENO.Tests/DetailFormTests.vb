@@ -86,6 +86,40 @@ Public Class DetailFormTests
         Assert.Equal({"오피스텔", "경기도", "의정부시", "민락동", "Y", "30000", "4%", "일반"}, {p.PropertyType, p.AddressC, p.AddressG, p.AddressD, p.Type_Jeonse, p.Price_Jeonse, p.Converted4Percent, p.OwnershipType})
     End Sub
 
+    ''' <summary>Issue 11: an opened property shows its split address and 중개사메모, 수정 keeps them; no address selects no 시도.</summary>
+    <Fact>
+    Public Sub Open_ShowsSavedAddressAndMemo_AndEditKeepsThem()
+        WithForm(0, Sub(f)
+                        f.TX_ComplexName.Text = "래미안대치"
+                        f.cmbSido.SelectedItem = "서울특별시"
+                        f.cmbGugun.SelectedItem = "강남구"
+                        f.cmbDong.SelectedItem = "대치동"
+                        f.TX_DetailAD.Text = "316 래미안대치"
+                        f.TX_ADMemo.Text = "광고 메모"
+                        Click(f.Btn_Add)
+                    End Sub)
+        Dim id = Stored("래미안대치").ID.Value
+        For pass = 1 To 2
+            WithForm(id, Sub(f)
+                             Assert.Equal({"서울특별시", "강남구", "대치동", "316 래미안대치", "광고 메모"}, {f.cmbSido.Text, f.cmbGugun.Text, f.cmbDong.Text, f.TX_DetailAD.Text, f.TX_ADMemo.Text})
+                             Click(f.Btn_Edit)
+                         End Sub)
+        Next
+        Dim p = Stored("래미안대치")
+        Assert.Equal({"서울특별시", "강남구", "대치동", "316 래미안대치", "광고 메모"}, {p.AddressC, p.AddressG, p.AddressD, p.AddressDetail, p.ADMemo})
+
+        WithForm(0, Sub(f)
+                        f.TX_ComplexName.Text = "주소없음"
+                        Click(f.Btn_Add)
+                    End Sub)
+        WithForm(Stored("주소없음").ID.Value, Sub(f)
+                                                Assert.Equal(-1, f.cmbSido.SelectedIndex)
+                                                Click(f.Btn_Edit)
+                                            End Sub)
+        Assert.Equal("", Stored("주소없음").AddressC)
+        UiThread.TakeMessages()
+    End Sub
+
     <Fact>
     Public Sub AddressCombos_FollowTheShippedFile()
         Assert.True(IO.File.Exists("EVLAFEN_Address.db"))
