@@ -235,7 +235,8 @@ Module DB_Module
         Temp_Form.ResultDataGrid.Columns(1).Width = 45
     End Sub
 
-    ' 매칭 규칙: 광고의 동(Building)과 매물의 동(Dong) 숫자가 같고, 광고 층("5/15"의 앞)과 매물 층 숫자가 같으며,
+    ' 매칭 규칙: 광고의 동(Building)과 매물의 동(Dong) 숫자가 같고, 광고 층("5/15"의 앞)과 매물 층 숫자가 같으며
+    ' (매물 층수(Floor)가 비었으면 호(Ho)의 마지막 두 자리 앞: 1203호 -> 12층),
     ' 매물이 광고의 거래유형(매매/전세/월세 = Type_Maemae/Type_Jeonse/Type_Wulse "Y")을 내놓았으면 매칭.
     ' 광고가격(대표가 또는 상세가, 만원 환산)이 매물가격과 같으면 초록색, 다르면 빨간색.
     ' 동·층만 같고 거래유형이 없으면 파란색(매칭 아님), 그 밖에는 상태 없음.
@@ -247,7 +248,7 @@ Module DB_Module
                     Dim props = dbManager.GetPropertyListByComplex(g.Key & "")
                     For Each ad In g
                         Dim same = props.Where(Function(p) Digits(p.Dong) <> "" AndAlso Digits(p.Dong) = Digits(ad.Building) AndAlso
-                                                    Digits(p.Floor) <> "" AndAlso Digits(p.Floor) = Digits(If(ad.Floor, "").Split("/"c)(0))).ToList()
+                                                    FloorOf(p) <> "" AndAlso FloorOf(p) = Digits(If(ad.Floor, "").Split("/"c)(0))).ToList()
                         Dim hits = same.Where(Function(p) OfferPrice(p, ad.Trade_Type) IsNot Nothing).ToList()
                         Dim prices = ad.Details.Select(Function(d) d.Price).Concat({ad.Title_Price}).Where(Function(x) x <> "").Select(AddressOf Price)
                         Dim equal As Func(Of PropertyModel, Boolean) = Function(p) prices.Contains(Price(OfferPrice(p, ad.Trade_Type)))
@@ -273,6 +274,11 @@ Module DB_Module
 
     Private Function Digits(s As String) As String
         Return New String(If(s, "").Where(Function(c) Char.IsDigit(c)).ToArray())
+    End Function
+
+    Private Function FloorOf(p As PropertyModel) As String
+        Dim ho = Digits(p.Ho)
+        Return If(Digits(p.Floor) <> "", Digits(p.Floor), If(ho.Length > 2, ho.Substring(0, ho.Length - 2), ""))
     End Function
 
     ' 매물이 그 거래유형을 내놓았으면 가격, 아니면 Nothing (월세는 보증금/월세)

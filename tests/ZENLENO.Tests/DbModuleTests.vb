@@ -83,9 +83,10 @@ Public Class DbModuleTests
     <Fact>
     Public Sub Matching_MarksAdsAndWritesProperties()
         dbManager.InsertPropertiesBulk({
-            New PropertyModel With {.ComplexName = "DB매칭", .Dong = "101", .Ho = "501", .Floor = "5", .Type_Maemae = "Y", .Price_Maemae = "53,000"},
-            New PropertyModel With {.ComplexName = "DB매칭", .Dong = "102동", .Ho = "301", .Floor = "3층", .Type_Jeonse = "Y", .Price_Jeonse = "30000"},
-            New PropertyModel With {.ComplexName = "DB매칭", .Dong = "103", .Ho = "701", .Floor = "7", .Type_Maemae = "Y", .Price_Maemae = "60000", .Type_Wulse = "N"}}.ToList())
+            New PropertyModel With {.ComplexName = "DB매칭", .Dong = "101", .Ho = "501", .Type_Maemae = "Y", .Price_Maemae = "53,000"},
+            New PropertyModel With {.ComplexName = "DB매칭", .Dong = "102동", .Ho = "301호", .Type_Jeonse = "Y", .Price_Jeonse = "30000"},
+            New PropertyModel With {.ComplexName = "DB매칭", .Dong = "103", .Ho = "701", .Floor = "7층", .Type_Maemae = "Y", .Price_Maemae = "60000", .Type_Wulse = "N"},
+            New PropertyModel With {.ComplexName = "DB매칭", .Dong = "104", .Ho = "1203", .Type_Maemae = "Y", .Price_Maemae = "50000"}}.ToList())
         PrepareNaverSearch("DB매칭")
         SaveRealEstateToDB({Ad("DB매칭", "101동", "5/15", "매매", "5억 3,000", "가중개"), Ad("DB매칭", "102동", "3/20", "전세", "3억 5,000", "나중개"),
                             Ad("DB매칭", "103동", "7/15", "월세", "1억/100", "다중개"), Ad("DB매칭", "104동", "5/15", "매매", "5억", "라중개")}.ToList())
@@ -105,5 +106,7 @@ Public Class DbModuleTests
         Assert.Equal({"O", "5억 3,000", "5/15", "가격일치", "가중개", "매매"}, {p1.Matching, p1.AdPrice, p1.Adfloor, p1.Maemul_Status, p1.AgencyGroup, p1.Type_Maemul})
         Assert.Equal("가격상이", props("102동").Maemul_Status)
         Assert.True(String.IsNullOrEmpty(props("103").Matching))
+        ' 층수가 없는 매물은 호에서 층을 얻는다: 1203호는 12층이라 104동 5층 광고와 매칭되지 않는다.
+        Assert.True(String.IsNullOrEmpty(props("104").Matching))
     End Sub
 End Class
