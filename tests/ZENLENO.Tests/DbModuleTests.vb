@@ -106,7 +106,7 @@ Public Class DbModuleTests
         Assert.Equal({"O", "5억 3,000", "5/15", "가격일치", "가중개", "매매"}, {p1.Matching, p1.AdPrice, p1.Adfloor, p1.Maemul_Status, p1.AgencyGroup, p1.Type_Maemul})
         Assert.Equal("가격상이", props("102동").Maemul_Status)
         Assert.True(String.IsNullOrEmpty(props("103").Matching))
-        ' 층수가 없는 매물은 호에서 층을 얻는다: 1203호는 12층이라 104동 5층 광고와 매칭되지 않는다.
+        ' without 층수 the floor comes from 호: 1203 is the 12th floor, so the 5th-floor 104동 ad does not match
         Assert.True(String.IsNullOrEmpty(props("104").Matching))
     End Sub
 End Class
