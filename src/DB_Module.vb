@@ -240,6 +240,7 @@ Module DB_Module
     ' 매물이 광고의 거래유형(매매/전세/월세 = Type_Maemae/Type_Jeonse/Type_Wulse "Y")을 내놓았으면 매칭.
     ' 광고가격(대표가 또는 상세가, 만원 환산)이 매물가격과 같으면 초록색, 다르면 빨간색.
     ' 동·층만 같고 거래유형이 없으면 파란색(매칭 아님), 그 밖에는 상태 없음.
+    ' 한 번의 매칭에서 매물의 광고 항목은 그 매물에 맞는 첫 광고(ID 순, 광고 보기가 여는 광고)의 것, 뒤의 광고는 덮어쓰지 않음.
     Public Async Function RunAdMatchingForComplexAsync(name As String, dbManager As DatabaseManager) As Task
         Await Task.Run(
             Sub()
@@ -253,13 +254,14 @@ Module DB_Module
                         Dim prices = ad.Details.Select(Function(d) d.Price).Concat({ad.Title_Price}).Where(Function(x) x <> "").Select(AddressOf Price)
                         Dim equal As Func(Of PropertyModel, Boolean) = Function(p) prices.Contains(Price(OfferPrice(p, ad.Trade_Type)))
                         For Each p In hits
+                            If changed.Contains(p) Then Continue For
                             p.Matching = "O"
                             p.AdPrice = If(ad.Title_Price, ad.Details.FirstOrDefault()?.Price)
                             p.Adfloor = ad.Floor
                             p.Maemul_Status = If(equal(p), "가격일치", "가격상이")
                             p.AgencyGroup = String.Join(",", ad.Details.Select(Function(d) d.AgentName).Distinct())
                             p.Type_Maemul = ad.Trade_Type
-                            If Not changed.Contains(p) Then changed.Add(p)
+                            changed.Add(p)
                         Next
                         ad.Natchingflag = hits.Count > 0
                         ad.NatchingID = String.Join(",", hits.Select(Function(p) p.ID))

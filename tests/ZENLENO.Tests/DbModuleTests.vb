@@ -89,19 +89,24 @@ Public Class DbModuleTests
             New PropertyModel With {.ComplexName = "DB매칭", .Dong = "104", .Ho = "1203", .Type_Maemae = "Y", .Price_Maemae = "50000"}}.ToList())
         PrepareNaverSearch("DB매칭")
         SaveRealEstateToDB({Ad("DB매칭", "101동", "5/15", "매매", "5억 3,000", "가중개"), Ad("DB매칭", "102동", "3/20", "전세", "3억 5,000", "나중개"),
-                            Ad("DB매칭", "103동", "7/15", "월세", "1억/100", "다중개"), Ad("DB매칭", "104동", "5/15", "매매", "5억", "라중개")}.ToList())
+                            Ad("DB매칭", "103동", "7/15", "월세", "1억/100", "다중개"), Ad("DB매칭", "104동", "5/15", "매매", "5억", "라중개"),
+                            Ad("DB매칭", "101동", "5/15", "매매", "5억 5,000", "마중개")}.ToList())
 
         RunAdMatchingForComplexAsync("DB매칭", dbManager).Wait()
 
         Dim props = dbManager.GetPropertyListByComplex("DB매칭").ToDictionary(Function(p) p.Dong)
-        Dim ads = GetRealEstateListByComplex("DB매칭").ToDictionary(Function(a) a.Building)
-        Assert.Equal(4, ads.Count)
+        Dim all = GetRealEstateListByComplex("DB매칭")
+        Dim ads = all.Take(4).ToDictionary(Function(a) a.Building)
+        Assert.Equal(5, all.Count)
         Assert.Equal({"초록색", "빨간색", "파란색", ""}, ads.Values.Select(Function(a) a.NatchingStatus))
         Assert.Equal({True, True, False, False}, ads.Values.Select(Function(a) a.Natchingflag))
         Assert.Equal(props("101").ID.ToString(), ads("101동").NatchingID)
         Assert.Equal(props("102동").ID.ToString(), ads("102동").NatchingID)
         Assert.Equal("", ads("103동").NatchingID)
 
+        Assert.Equal({"빨간색", props("101").ID.ToString()}, {all(4).NatchingStatus, all(4).NatchingID})
+
+        ' the later, dearer 101동 ad does not overwrite what the first ad wrote
         Dim p1 = props("101")
         Assert.Equal({"O", "5억 3,000", "5/15", "가격일치", "가중개", "매매"}, {p1.Matching, p1.AdPrice, p1.Adfloor, p1.Maemul_Status, p1.AgencyGroup, p1.Type_Maemul})
         Assert.Equal("가격상이", props("102동").Maemul_Status)
