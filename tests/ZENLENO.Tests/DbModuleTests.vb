@@ -103,10 +103,9 @@ Public Class DbModuleTests
         Assert.Equal(props("101").ID.ToString(), ads("101동").NatchingID)
         Assert.Equal(props("102동").ID.ToString(), ads("102동").NatchingID)
         Assert.Equal("", ads("103동").NatchingID)
-
+        ' the later, dearer 101동 ad is marked too, but does not overwrite what the first ad wrote
         Assert.Equal({"빨간색", props("101").ID.ToString()}, {all(4).NatchingStatus, all(4).NatchingID})
 
-        ' the later, dearer 101동 ad does not overwrite what the first ad wrote
         Dim p1 = props("101")
         Assert.Equal({"O", "5억 3,000", "5/15", "가격일치", "가중개", "매매"}, {p1.Matching, p1.AdPrice, p1.Adfloor, p1.Maemul_Status, p1.AgencyGroup, p1.Type_Maemul})
         Assert.Equal("가격상이", props("102동").Maemul_Status)
