@@ -429,8 +429,7 @@ Public Class Client_Form
         Dim minPriceText As String = FormatPrice(ModernRangeSlider1.ValueMin * 10000000L)
         Dim maxPriceText As String = FormatPrice(ModernRangeSlider1.ValueMax * 10000000L)
 
-        ' At the upper bound the label shows "최대" instead of an amount. The search treats that
-        ' text as "no upper limit".
+        ' At the upper bound the label shows "최대" instead of an amount.
         If ModernRangeSlider1.ValueMax = ModernRangeSlider1.Maximum Then
             maxPriceText = "최대"
         End If
@@ -518,19 +517,17 @@ Public Class Client_Form
         ' 300,000만원, which is 30억.
         Dim minMaemae As Long = ModernRangeSlider1.ValueMin * priceUnit
         Dim maxMaemae As Long = ModernRangeSlider1.ValueMax * priceUnit
-        ' The flag is read from the label text, so it depends on the ValueChanged handler having
-        ' run. It is true whenever the upper thumb sits at the slider's current Maximum, and that
-        ' includes the top of a band picked in the combo. It is also true while the label still
-        ' shows its initial "전체".
-        Dim isMaeMaeUnlimited As Boolean = LB_범위매매V.Text.Contains("최대") OrElse LB_범위매매V.Text.Contains("전체")
+        ' There is no upper limit only when the upper thumb sits at the top of the last band
+        ' ("~ 전체"). At the top of any other band, that band's top is the limit.
+        Dim isMaeMaeUnlimited As Boolean = CO_매매범위.Text.EndsWith("전체") AndAlso ModernRangeSlider1.ValueMax = ModernRangeSlider1.Maximum
 
         Dim minBojeung As Long = ModernRangeSlider2.ValueMin * priceUnit
         Dim maxBojeung As Long = ModernRangeSlider2.ValueMax * priceUnit
-        Dim isBoJeungUnlimited As Boolean = LB_범위보증금V.Text.Contains("최대") OrElse LB_범위보증금V.Text.Contains("전체")
+        Dim isBoJeungUnlimited As Boolean = CO_보증금범위.Text.EndsWith("전체") AndAlso ModernRangeSlider2.ValueMax = ModernRangeSlider2.Maximum
 
         Dim minWolse As Long = ModernRangeSlider3.ValueMin * rentUnit
         Dim maxWolse As Long = ModernRangeSlider3.ValueMax * rentUnit
-        Dim isWolSeUnlimited As Boolean = LB_범위월세V.Text.Contains("최대") OrElse LB_범위월세V.Text.Contains("전체")
+        Dim isWolSeUnlimited As Boolean = CO_월세범위.Text.EndsWith("전체") AndAlso ModernRangeSlider3.ValueMax = ModernRangeSlider3.Maximum
 
         ' 2. DB에 조건 전달 및 조회 요청
         Dim dbManager As New DatabaseManager()

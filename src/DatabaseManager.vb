@@ -216,13 +216,14 @@ Public Class DatabaseManager
         Dim sql As String = "SELECT DISTINCT 시군구명 FROM TB_ADDRESS WHERE 시도명 = @Sido AND 시군구명 IS NOT NULL AND 시군구명 <> '' ORDER BY 시군구명"
         Using conn As New SQLiteConnection(addressConnectionString)
             conn.Open()
-            Dim cmd As New SQLiteCommand(sql, conn)
-            ' sido is compared by exact equality, so it must be a name as returned by GetSidoList.
-            cmd.Parameters.AddWithValue("@Sido", sido)
-            Using reader = cmd.ExecuteReader()
-                While reader.Read()
-                    list.Add(reader("시군구명").ToString())
-                End While
+            Using cmd As New SQLiteCommand(sql, conn)
+                ' sido is compared by exact equality, so it must be a name as returned by GetSidoList.
+                cmd.Parameters.AddWithValue("@Sido", sido)
+                Using reader = cmd.ExecuteReader()
+                    While reader.Read()
+                        list.Add(reader("시군구명").ToString())
+                    End While
+                End Using
             End Using
         End Using
         Return list
@@ -235,13 +236,14 @@ Public Class DatabaseManager
         Dim sql As String = "SELECT DISTINCT 읍면동명 FROM TB_ADDRESS WHERE 시도명 = @Sido AND 시군구명 = @Gugun AND 읍면동명 IS NOT NULL ORDER BY 읍면동명"
         Using conn As New SQLiteConnection(addressConnectionString)
             conn.Open()
-            Dim cmd As New SQLiteCommand(sql, conn)
-            cmd.Parameters.AddWithValue("@Sido", sido)
-            cmd.Parameters.AddWithValue("@Gugun", gugun)
-            Using reader = cmd.ExecuteReader()
-                While reader.Read()
-                    list.Add(reader("읍면동명").ToString())
-                End While
+            Using cmd As New SQLiteCommand(sql, conn)
+                cmd.Parameters.AddWithValue("@Sido", sido)
+                cmd.Parameters.AddWithValue("@Gugun", gugun)
+                Using reader = cmd.ExecuteReader()
+                    While reader.Read()
+                        list.Add(reader("읍면동명").ToString())
+                    End While
+                End Using
             End Using
         End Using
         Return list

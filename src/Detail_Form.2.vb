@@ -367,9 +367,9 @@ Partial Public Class Detail_Form
 
         ' 7. 4개 이상의 부분(상세주소)이 있으면 텍스트 박스에 설정
         If parts.Length >= 4 Then
-            ' Only the fourth word is kept. An address such as "A B C 12 Main" puts only "12" into
-            ' TX_DetailAD.
-            TX_DetailAD.Text = parts(3)
+            ' Every word from the fourth on is kept. An address such as "A B C 12 Main" puts "12 Main"
+            ' into TX_DetailAD.
+            TX_DetailAD.Text = String.Join(" ", parts, 3, parts.Length - 3)
         End If
     End Sub
 

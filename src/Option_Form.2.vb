@@ -42,7 +42,8 @@ Partial Public Class Option_Form
         Set_Option.CompanyName = TX_ComplexName.Text.Trim
         Set_Option.UserName = TX_UserName.Text.Trim
         Set_Option.ListFont = CO_Font.Text.Trim
-        Set_Option.ListFontSize = CInt(CO_F_Size.Text.Trim)
+        Dim fontSize As Integer
+        If Integer.TryParse(CO_F_Size.Text.Trim, fontSize) Then Set_Option.ListFontSize = fontSize
     End Sub
 
     '환경설정 업데이트

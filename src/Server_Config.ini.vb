@@ -53,6 +53,7 @@ Public Module ServerConfigManager
             Else
                 ' 파일이 없으면 기본값으로 새로 생성
                 Set_Server = New ServerSettings
+                If 유저직급 = "하부회원" Then Set_Server.PC_Type = "추가PC" ' 하부 회원인 경우 추가PC
                 ' The file is written only when it is missing.
                 SaveServerConfig()
             End If

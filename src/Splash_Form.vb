@@ -42,8 +42,14 @@ Public Class Splash_Form
                 ProgressBar1.Style = ProgressBarStyle.Marquee
 
                 ' 오래 걸리는 I/O 작업은 Task.Run으로 스레드 점유 방지
-                Await Task.Run(Sub()
-                                   ZipFile.ExtractToDirectory(zipPath, dbDir)
+                Dim migrated As Boolean = Await Task.Run(Function()
+                                   Try
+                                       ZipFile.ExtractToDirectory(zipPath, dbDir)
+                                   Catch
+                                       ' 중간에 실패한 DB 폴더는 지워서 다음 실행 때 다시 받도록 합니다.
+                                       If Directory.Exists(dbDir) Then Directory.Delete(dbDir, True)
+                                       Throw
+                                   End Try
 
                                    ' [안전한 DB 복사 로직]
                                    Dim clientDbSrc As String = Path.Combine(baseDir, "ClientDB.sqlite")
@@ -55,9 +61,10 @@ Public Class Splash_Form
                                        End If
                                    Catch ex As Exception
                                        MsgBox("데이터베이스 파일을 이동하는 중 백신 프로그램 등의 간섭이 발생했습니다. 잠시 후 다시 실행해주세요.")
+                                       Directory.Delete(dbDir, True)
                                        SendLogOut()
                                        Application.Exit()
-                                       Exit Sub
+                                       Return False
                                    End Try
 
                                    Try
@@ -66,13 +73,16 @@ Public Class Splash_Form
                                        End If
                                    Catch ex As Exception
                                        MsgBox("데이터베이스 파일을 이동하는 중 백신 프로그램 등의 간섭이 발생했습니다. 잠시 후 다시 실행해주세요.")
+                                       Directory.Delete(dbDir, True)
                                        SendLogOut()
                                        Application.Exit()
-                                       Exit Sub
+                                       Return False
                                    End Try
 
                                    If File.Exists(zipPath) Then IO.File.Delete(zipPath)
-                               End Sub)
+                                   Return True
+                               End Function)
+                If Not migrated Then Exit Sub
 
             End If
 
@@ -154,6 +164,7 @@ Public Class Splash_Form
 
         Catch ex As Exception
             MsgBox($"셋팅 중 오류가 발생했습니다: {ex.Message}")
+            SendLogOut()
             Application.Exit()
         End Try
     End Sub

@@ -89,7 +89,7 @@ Partial Public Class Temp_Form
         Dim grid As DataGridView = CType(sender, DataGridView)
 
         ' 네이버매물선택 열 확인
-        If e.RowIndex >= 0 AndAlso grid.Columns(e.ColumnIndex).Name = "Natchingflag" Then
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso grid.Columns(e.ColumnIndex).Name = "Natchingflag" Then
             ' 배경 그리기
             e.PaintBackground(e.CellBounds, True)
 
@@ -105,15 +105,16 @@ Partial Public Class Temp_Form
             Dim textColor As Color = If(isChecked, Color.Green, Color.Red)
 
             ' 가운데 정렬을 위한 StringFormat
-            Dim stringFormat As New StringFormat() With {
+            Using stringFormat As New StringFormat() With {
             .Alignment = StringAlignment.Center,
             .LineAlignment = StringAlignment.Center
         }
 
-            ' 텍스트 그리기 (굵게 + 색상)
-            Using boldFont As New Font(grid.Font, FontStyle.Bold)
-                Using brush As New SolidBrush(textColor)
-                    e.Graphics.DrawString(displayText, boldFont, brush, e.CellBounds, stringFormat)
+                ' 텍스트 그리기 (굵게 + 색상)
+                Using boldFont As New Font(grid.Font, FontStyle.Bold)
+                    Using brush As New SolidBrush(textColor)
+                        e.Graphics.DrawString(displayText, boldFont, brush, e.CellBounds, stringFormat)
+                    End Using
                 End Using
             End Using
 

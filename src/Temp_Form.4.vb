@@ -79,11 +79,9 @@ Partial Public Class Temp_Form
                                     ' 광고/확인매물 is_new 체크
                                     If 검색등록 IsNot Nothing AndAlso 검색등록.Count > 0 Then
                                         For Each item In validList
-                                            ' Like treats the stored values as patterns, so *, ?,
-                                            ' # and [ ] in them act as wildcards. ComplexName and Floor
-                                            ' are compared exactly. Any match marks the listing as
-                                            ' not new.
-                                            Dim oldResult = 검색등록.FirstOrDefault(Function(x) (item.Building Like x.Building) AndAlso x.ComplexName = item.ComplexName AndAlso (item.PropertyType Like x.PropertyType) AndAlso x.Floor = item.Floor AndAlso (item.Direction Like x.Direction) AndAlso (item.SupplyArea Like x.SupplyArea) AndAlso (item.First_Agent Like x.First_Agent))
+                                            ' Every field is compared exactly. Any match marks the
+                                            ' listing as not new.
+                                            Dim oldResult = 검색등록.FirstOrDefault(Function(x) (item.Building = x.Building) AndAlso x.ComplexName = item.ComplexName AndAlso (item.PropertyType = x.PropertyType) AndAlso x.Floor = item.Floor AndAlso (item.Direction = x.Direction) AndAlso (item.SupplyArea = x.SupplyArea) AndAlso (item.First_Agent = x.First_Agent))
                                             If oldResult IsNot Nothing Then
 
                                             Else
@@ -152,7 +150,9 @@ Partial Public Class Temp_Form
         ' The handler is attached before Source is set, so an early NavigationCompleted event is
         ' not missed.
         AddHandler Web_Browser.NavigationCompleted, handler
-        Web_Browser.Source = New Uri(url) ' 페이지 이동
+        ' Navigate starts a navigation even when the page already shows url; setting an unchanged
+        ' Source would not.
+        If Web_Browser.CoreWebView2 IsNot Nothing Then Web_Browser.CoreWebView2.Navigate(url) Else Web_Browser.Source = New Uri(url) ' 페이지 이동
         Return Await tcs.Task
     End Function
 

@@ -130,8 +130,8 @@ Partial Public Class Temp_Form
 
                     currentGroup.PropertyType = GetStringBetween(cardHtml, "_item-summary"">", "<")
                     ' Splitting on the summary marker gives index 1 as the property type, 2 as
-                    ' area, 3 as floor and 4 as direction. Floor and direction are left unset when
-                    ' the card has fewer fields.
+                    ' area, 3 as floor and 4 as direction. Area, floor and direction are left unset
+                    ' when the card has fewer fields.
                     Dim summaryParts() As String = cardHtml.Split(New String() {"_item-summary"">"}, StringSplitOptions.None)
 
                     If summaryParts.Length > 3 Then
@@ -141,7 +141,7 @@ Partial Public Class Temp_Form
                         currentGroup.Direction = summaryParts(4).Split("<"c)(0).Trim()
                     End If
 
-                    Dim areaString As String = summaryParts(2).Split("<"c)(0).Trim()
+                    Dim areaString As String = If(summaryParts.Length > 2, summaryParts(2).Split("<"c)(0).Trim(), "")
 
                     ' An area like "112(전용84)" gives SupplyArea "112" and PrivateArea "84".
                     ' Without "(" both stay unset.

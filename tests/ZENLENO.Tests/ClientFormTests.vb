@@ -2,7 +2,7 @@
 ' 관심 and search filters (button and Enter), the favourite toggle from the right-click menu, delete after
 ' confirming, add (with the duplicate check) and edit in CDetail_Form with the list refreshed, the property
 ' match search with its count and double-click, the owner sync, minimise/full screen/close; and the rules:
-' FormatPrice, the range combo bands, the unlimited flags read from the labels, the favourite star
+' FormatPrice, the range combo bands, the unlimited flag of the last band, the favourite star
 ' mapping and the owner sync's matching of existing phones.
 Public Class ClientFormTests
     Implements IClassFixture(Of TestServer)
@@ -187,19 +187,21 @@ Public Class ClientFormTests
     Public Sub MatchSearch_CountUnlimitedFlagAndDoubleClick()
         AddProperty(New PropertyModel With {.PropertyType = "아파트", .ComplexName = "래미안", .Type_Maemae = "Y", .Price_Maemae = "250,000"})
         AddProperty(New PropertyModel With {.PropertyType = "아파트", .ComplexName = "래미안", .Type_Maemae = "Y", .Price_Maemae = "350000"})
+        AddProperty(New PropertyModel With {.PropertyType = "아파트", .ComplexName = "래미안", .Dong = "301", .Type_Maemae = "Y", .Price_Maemae = "6000000"})
         Dim xi = AddProperty(New PropertyModel With {.PropertyType = "아파트", .ComplexName = "자이", .Type_Jeonse = "Y", .Price_Jeonse = "50000"})
         WithClients(Sub(f)
                         Assert.Equal({"모든단지", "래미안", "자이"}, f.CO_Search단지.Items.Cast(Of String).ToArray())
                         f.CK_매매.Checked = True
-                        ' The upper thumb at the end of the band: the label says 최대, so there is no upper limit.
+                        ' The upper thumb at the top of the 0원 ~ 30억 band: the label says 최대, but 30억 is the limit.
                         f.ModernRangeSlider1.ValueMax = f.ModernRangeSlider1.Maximum
                         Assert.Equal("0 ~ 최대", f.LB_범위매매V.Text)
                         Click(f.Btn_Search)
-                        Assert.Equal("검색결과 : 2건", f.Btn_Result_Cnt.Text)
-                        f.ModernRangeSlider1.ValueMax = 260
-                        Assert.Equal("0 ~ 26억", f.LB_범위매매V.Text)
+                        Assert.Equal("검색결과 : 1건", f.Btn_Result_Cnt.Text)
+                        ' The last band, thumbs where the combo put them: no upper limit above 300억.
+                        f.CO_매매범위.SelectedItem = "300억 ~ 전체"
                         Click(f.Btn_Search)
                         Assert.Equal("검색결과 : 1건", f.Btn_Result_Cnt.Text)
+                        Assert.Equal({"301"}, Column(f.ResultGrid, "Dong"))
                         f.CK_매매.Checked = False
                         f.CK_전세.Checked = True
                         f.CO_Search단지.SelectedItem = "자이"

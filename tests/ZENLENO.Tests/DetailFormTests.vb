@@ -143,7 +143,7 @@ Public Class DetailFormTests
     Public Sub AutoSetAddress_MatchesByCharactersThenSubstring()
         WithForm(0, Sub(f)
                         f.AutoSetAddress("서울 강남 역삼동 12-3 101호")
-                        Assert.Equal({"서울특별시", "강남구", "역삼동", "12-3"}, {f.cmbSido.Text, f.cmbGugun.Text, f.cmbDong.Text, f.TX_DetailAD.Text})
+                        Assert.Equal({"서울특별시", "강남구", "역삼동", "12-3 101호"}, {f.cmbSido.Text, f.cmbGugun.Text, f.cmbDong.Text, f.TX_DetailAD.Text})
                         ' Every character of the key in any order: the first such item wins, so 양주시 picks 남양주시.
                         f.AutoSetAddress("경기 양주시 다산동")
                         Assert.Equal({"경기도", "남양주시", "다산동"}, {f.cmbSido.Text, f.cmbGugun.Text, f.cmbDong.Text})

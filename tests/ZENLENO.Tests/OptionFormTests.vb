@@ -94,8 +94,14 @@ Public Class OptionFormTests
             Assert.Equal("메인PC", ServerConfigManager.Set_Server.PC_Type)
             Assert.Equal(5000, ServerConfigManager.Set_Server.Port)
 
-            IO.File.WriteAllText(serverFile, "{""PC_Type"":""메인PC"",""Main_IP"":""10.0.0.5"",""Port"":6000}")
+            ' A sub-member's first start writes 추가PC.
+            IO.File.Delete(serverFile)
             유저직급 = "하부회원"
+            ServerConfigManager.LoadServerConfig()
+            Assert.Equal("추가PC", ServerConfigManager.Set_Server.PC_Type)
+            Assert.Contains("추가PC", IO.File.ReadAllText(serverFile))
+
+            IO.File.WriteAllText(serverFile, "{""PC_Type"":""메인PC"",""Main_IP"":""10.0.0.5"",""Port"":6000}")
             ServerConfigManager.LoadServerConfig()
             Assert.Equal("추가PC", ServerConfigManager.Set_Server.PC_Type)
             Assert.Equal("10.0.0.5", ServerConfigManager.Set_Server.Main_IP)

@@ -1,7 +1,8 @@
 ' The vendor's web services (issue 4) through the stand-in stubs/VendorServices, started on the loopback
 ' port that the test App.config gives every outside address: the licence API refuses every login, the
 ' public-IP lookup answers the caller's address, and Splash_Form downloads DB.zip, unpacks it to DB/,
-' migrates ClientDB.sqlite/PropertyDB.sqlite and starts the server from there.
+' migrates ClientDB.sqlite/PropertyDB.sqlite and starts the server from there; a database that cannot be
+' copied stops that start.
 Public Class VendorStandIn
     Implements IDisposable
 
@@ -101,6 +102,26 @@ Public Class VendorTests
         ServerConfigManager.Set_Server.Main_IP = "127.0.0.1"
         ServerConfigManager.Set_Server.Port = 5000
         Try
+            ' A database that cannot be copied stops the start before the server and the main form, and
+            ' the DB folder goes, so that the next start downloads and migrates again.
+            UiThread.TakeMessages()
+            Using lock As New IO.FileStream(IO.Path.Combine(baseDir, names(0)), IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                ' Application.Exit asks the open forms first: the screen under test says no.
+                UiThread.Run(Sub()
+                                 AddHandler ZENLENO.My.MyProject.Forms.Splash_Form.FormClosing, Sub(s, e) e.Cancel = e.CloseReason = CloseReason.ApplicationExitCall
+                                 ZENLENO.My.MyProject.Forms.Splash_Form.Show()
+                             End Sub)
+                Assert.True(UiThread.WaitFor(Function() UiThread.Messages.Count > 0, 60))
+                Threading.Thread.Sleep(3000)
+            End Using
+            Assert.Contains("백신", UiThread.TakeMessages().Single())
+            UiThread.Run(Sub()
+                             Assert.StartsWith("파일 압축을 해제하고", ZENLENO.My.MyProject.Forms.Splash_Form.LB_Status.Text)
+                             Assert.False(Application.OpenForms.OfType(Of Main_Form).Any(Function(f) f.Visible))
+                             ZENLENO.My.MyProject.Forms.Splash_Form.Close()
+                         End Sub)
+            Assert.False(IO.Directory.Exists(dbDir))
+
             UiThread.Run(Sub() ZENLENO.My.MyProject.Forms.Splash_Form.Show())
             Assert.True(UiThread.WaitFor(Function() Application.OpenForms.OfType(Of Main_Form).Any(Function(f) f.Visible), 60))
             Assert.True(IO.File.Exists(IO.Path.Combine(dbDir, "ZENLENO_Server.exe")))
