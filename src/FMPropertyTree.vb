@@ -341,6 +341,8 @@ Public Class FMPropertyTree
                 Dim iconY = r.Top + (h - img.Height) \ 2
                 g.DrawImage(img, x, iconY, img.Width, img.Height)
                 x += img.Width + 6
+                ' ImageList hands out a copy of the image on every read.
+                img.Dispose()
             End If
         End If
 
@@ -518,6 +520,12 @@ Public Class FMPropertyTree
             _isScrolling = False
             Invalidate()
         End If
+    End Sub
+
+    Protected Overrides Sub OnMouseLeave(e As EventArgs)
+        MyBase.OnMouseLeave(e)
+        _hoverNode = Nothing
+        Invalidate()
     End Sub
 
 #End Region

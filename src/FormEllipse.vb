@@ -27,6 +27,10 @@ Public Class FormEllipse
         ) As IntPtr
     End Function
 
+    <DllImport("Gdi32.dll")>
+    Private Shared Function DeleteObject(ByVal hObject As IntPtr) As Boolean
+    End Function
+
 #End Region
 
 #Region "Field, _targetForm"
@@ -88,14 +92,21 @@ Public Class FormEllipse
 #Region "ApplyRegion()"
     Private Sub ApplyRegion()
         ' CornerRadius is passed as the corner ellipse's width and height, so it acts as a
-        ' diameter. The default 30 gives roughly 15-pixel rounding.
-        If Not _targetForm Is Nothing Then _targetForm.Region = Region.FromHrgn(CreateRoundRectRgn( _
-          0 _
-        , 0 _
-        , _targetForm.Width _
-        , _targetForm.Height _
-        , _cornerRadius _
-        , _cornerRadius))
+        ' diameter. The default 30 gives roughly 15-pixel rounding. Region.FromHrgn copies the GDI
+        ' region, so the handle is deleted after it, and the form's previous Region is disposed.
+        If Not _targetForm Is Nothing Then
+            Dim oldRegion As Region = _targetForm.Region
+            Dim hRgn As IntPtr = CreateRoundRectRgn( _
+              0 _
+            , 0 _
+            , _targetForm.Width _
+            , _targetForm.Height _
+            , _cornerRadius _
+            , _cornerRadius)
+            _targetForm.Region = Region.FromHrgn(hRgn)
+            DeleteObject(hRgn)
+            If oldRegion IsNot Nothing Then oldRegion.Dispose()
+        End If
     End Sub
 
 #End Region

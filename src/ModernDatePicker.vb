@@ -149,8 +149,10 @@ Public Class ModernDatePicker
 
         ' 전체 외곽 테두리
         Using path = GetRoundedRectPath(rect, _cornerRadius)
-            g.FillPath(New SolidBrush(Me.BackColor), path)
-            g.DrawPath(New Pen(_borderColor, 1), path)
+            Using backBrush As New SolidBrush(Me.BackColor), borderPen As New Pen(_borderColor, 1)
+                g.FillPath(backBrush, path)
+                g.DrawPath(borderPen, path)
+            End Using
         End Using
 
         ' 화살표 아이콘 만들기 (우측 중앙)

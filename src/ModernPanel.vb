@@ -199,9 +199,9 @@ Public Class ModernPanel
 
     ' --- 더블클릭 처리 ---
     Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
-        ' MouseDoubleClick is raised only when no child control lies under the point. Skipping the
-        ' base call means no handlers run.
-        Dim child As Control = Me.GetChildAtPoint(e.Location)
+        ' MouseDoubleClick is raised only when no visible child control lies under the point.
+        ' Skipping the base call means no handlers run.
+        Dim child As Control = Me.GetChildAtPoint(e.Location, GetChildAtPointSkip.Invisible)
         If child Is Nothing Then
             ' 자식 컨트롤이 없는 빈 영역을 더블클릭한 경우에만 기본 처리를 합니다.
             MyBase.OnMouseDoubleClick(e)

@@ -23,9 +23,10 @@ Public Class ModernRangeSlider
         End Get
         Set(value As Integer)
             _minimum = value
-            ' Raising Minimum pulls ValueMin up to it without raising ValueChanged. ValueMax is
-            ' not touched here.
+            ' Raising Minimum pulls ValueMin, and ValueMax when it lies below, up to it without
+            ' raising ValueChanged.
             If _valueMin < _minimum Then _valueMin = _minimum
+            If _valueMax < _minimum Then _valueMax = _minimum
             Invalidate()
         End Set
     End Property
@@ -38,6 +39,7 @@ Public Class ModernRangeSlider
         Set(value As Integer)
             _maximum = value
             If _valueMax > _maximum Then _valueMax = _maximum
+            If _valueMin > _maximum Then _valueMin = _maximum
             Invalidate()
         End Set
     End Property
@@ -144,13 +146,19 @@ Public Class ModernRangeSlider
                             ' 그림자 효과 (약간 아래로)
                             Dim shadowRect = thumbRect
                             shadowRect.Offset(0, 1)
-                            g.FillEllipse(New SolidBrush(Color.FromArgb(50, 0, 0, 0)), shadowRect)
+                            Using shadowBrush As New SolidBrush(Color.FromArgb(50, 0, 0, 0))
+                                g.FillEllipse(shadowBrush, shadowRect)
+                            End Using
 
                             ' 손잡이 본체
-                            g.FillEllipse(New SolidBrush(ThumbColor), thumbRect)
+                            Using thumbBrush As New SolidBrush(ThumbColor)
+                                g.FillEllipse(thumbBrush, thumbRect)
+                            End Using
 
                             ' 테두리 (옅은 회색)
-                            g.DrawEllipse(New Pen(Color.LightGray, 1), thumbRect)
+                            Using borderPen As New Pen(Color.LightGray, 1)
+                                g.DrawEllipse(borderPen, thumbRect)
+                            End Using
                         End Sub
 
         ' 손잡이(Thumb) 그리기 (Max, Min 순서대로)
@@ -193,8 +201,8 @@ Public Class ModernRangeSlider
             Dim rectMax As New Rectangle(thumbXMax - ThumbSize \ 2, (Me.Height - ThumbSize) \ 2, ThumbSize, ThumbSize)
 
             ' The min thumb is tested first, so it takes the drag when both hit areas contain the
-            ' point.
-            If rectMin.Contains(e.Location) Then
+            ' point, unless both thumbs sit at the range start, where only the max thumb can move.
+            If rectMin.Contains(e.Location) AndAlso _valueMax > _minimum Then
                 isDraggingMin = True
             ElseIf rectMax.Contains(e.Location) Then
                 isDraggingMax = True

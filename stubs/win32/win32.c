@@ -1,5 +1,6 @@
 /* Stand-in for the Windows DLL calls that Mono lacks: Gdi32 CreateRoundRectRgn (FormEllipse) builds
-   the rounded region through libgdiplus, whose region handle Mono's Region.FromHrgn accepts; user32
+   the rounded region through libgdiplus, whose region handle Mono's Region.FromHrgn accepts (it copies
+   it), and Gdi32 DeleteObject frees that handle; user32
    ReleaseCapture and SendMessageA (title-bar drag) do nothing and return 0. App.config maps these
    DLLs here for non-Windows only, so Windows keeps the real ones. */
 typedef void *GpPath;
@@ -9,6 +10,7 @@ int GdipAddPathArc(GpPath path, float x, float y, float width, float height, flo
 int GdipClosePathFigure(GpPath path);
 int GdipCreateRegionPath(GpPath path, GpRegion *region);
 int GdipDeletePath(GpPath path);
+int GdipDeleteRegion(GpRegion region);
 
 void *CreateRoundRectRgn(int left, int top, int right, int bottom, int ellipseWidth, int ellipseHeight)
 {
@@ -25,6 +27,8 @@ void *CreateRoundRectRgn(int left, int top, int right, int bottom, int ellipseWi
     GdipDeletePath(path);
     return region;
 }
+
+int DeleteObject(void *obj) { return GdipDeleteRegion(obj) == 0; }
 
 int ReleaseCapture(void) { return 0; }
 

@@ -2,7 +2,7 @@
 ' 관심 and search filters (button and Enter), the favourite toggle from the right-click menu, delete after
 ' confirming, add (with the duplicate check) and edit in CDetail_Form with the list refreshed, the property
 ' match search with its count and double-click, the owner sync, minimise/full screen/close; and the rules:
-' FormatPrice, the range combo bands, the unlimited flag of the last band, the favourite star
+' FormatPrice, the range combo bands and slider thumbs, the unlimited flag of the last band, the favourite star
 ' mapping and the owner sync's matching of existing phones.
 Public Class ClientFormTests
     Implements IClassFixture(Of TestServer)
@@ -233,6 +233,22 @@ Public Class ClientFormTests
                         Assert.Equal("1500만 ~ 최대", f.LB_범위월세V.Text)
                         s3.ValueMin = 100
                         Assert.Equal("전체", f.LB_범위월세V.Text)
+                        ' Raising Minimum above ValueMax pulls both values up; no inverted range.
+                        s2.ValueMax = 650
+                        s2.Minimum = 700
+                        Assert.Equal({700, 700}, {s2.ValueMin, s2.ValueMax})
+                        ' The max thumb dragged down onto the min thumb at the start can be dragged up again.
+                        f.CO_매매범위.SelectedItem = "0원 ~ 30억"
+                        Dim y = s1.Height \ 2
+                        Raise(s1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, s1.Width - 8, y, 0))
+                        Raise(s1, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 8, y, 0))
+                        Raise(s1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 8, y, 0))
+                        Assert.Equal({0, 0}, {s1.ValueMin, s1.ValueMax})
+                        Raise(s1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 8, y, 0))
+                        Raise(s1, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, s1.Width \ 2, y, 0))
+                        Raise(s1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, s1.Width \ 2, y, 0))
+                        Assert.Equal(0, s1.ValueMin)
+                        Assert.InRange(s1.ValueMax, 100, 200)
                     End Sub)
     End Sub
 
