@@ -36,25 +36,13 @@ Public Class ClientFormTests
         Return dbManager.GetPropertyListByComplex(p.ComplexName).Last().ID.Value
     End Function
 
-    Private Shared Function Column(grid As DataGridView, name As String) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(name).Value.ToString()).ToArray()
-    End Function
-
     Private Shared Function Names(f As Client_Form) As String()
         Return Column(f.ClientGrid, "성명").OrderBy(Function(s) s).ToArray()
     End Function
 
     ''' <summary>Shows the default Client_Form (its Load lists the clients) and hands it to the test on the UI thread; closes it after.</summary>
     Private Shared Sub WithClients(test As Action(Of Client_Form))
-        UiThread.Run(Sub()
-                         Dim f = Forms.Client_Form
-                         f.Show()
-                         Try
-                             test(f)
-                         Finally
-                             f.Close()
-                         End Try
-                     End Sub)
+        WithShown(Function() Forms.Client_Form, test)
     End Sub
 
     <Fact>

@@ -18,15 +18,7 @@ Public Class DetailFormTests
 
     ''' <summary>Shows a Detail_Form (its Load runs) and hands it to the test on the UI thread; closes it after.</summary>
     Private Shared Sub WithForm(id As Integer, test As Action(Of Detail_Form))
-        UiThread.Run(Sub()
-                         Dim f As New Detail_Form With {.TargetID = id}
-                         f.Show()
-                         Try
-                             test(f)
-                         Finally
-                             f.Close()
-                         End Try
-                     End Sub)
+        WithShown(Function() New Detail_Form With {.TargetID = id}, test)
     End Sub
 
     Private Shared Function Stored(complex As String) As PropertyModel

@@ -20,21 +20,9 @@ Public Class MainFormTests
         Return nodes.Select(Function(n) $"{n.Text}:{n.Count}").ToArray()
     End Function
 
-    Private Shared Function Column(grid As DataGridView, name As String) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(name).Value.ToString()).ToArray()
-    End Function
-
     ''' <summary>Shows the default Main_Form (its Load runs) and hands it to the test on the UI thread; closes it after.</summary>
     Private Shared Sub WithMain(test As Action(Of Main_Form))
-        UiThread.Run(Sub()
-                         Dim f = Forms.Main_Form
-                         f.Show()
-                         Try
-                             test(f)
-                         Finally
-                             f.Close()
-                         End Try
-                     End Sub)
+        WithShown(Function() Forms.Main_Form, test)
     End Sub
 
     <Fact>

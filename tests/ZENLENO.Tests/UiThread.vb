@@ -53,6 +53,24 @@ Friend Module UiThread
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Shows the form that make gives (its Load runs) and hands it to the test on the UI thread; closes it after.</summary>
+    Public Sub WithShown(Of T As Form)(make As Func(Of T), test As Action(Of T))
+        Run(Sub()
+                Dim f = make()
+                f.Show()
+                Try
+                    test(f)
+                Finally
+                    f.Close()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>The texts of one column of a grid, row by row.</summary>
+    Public Function Column(grid As DataGridView, name As String) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(name).Value.ToString()).ToArray()
+    End Function
+
     ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
     Public Sub Run(action As Action)
         Dim err As Exception = Nothing
