@@ -11,6 +11,7 @@ Partial Public Class Detail_Form
     Inherits System.Windows.Forms.Form
 
     Public Property TargetID As Integer
+    Public Event DataSaved As EventHandler
 
     Private Sub pnlTitleBar_MouseDown(sender As Object, e As MouseEventArgs) Handles pnlTitleBar.MouseDown, Pic_Logo.MouseDown, LB_Title.MouseDown
         ' Only a left-button press on the title panel, logo or title label sends the message.

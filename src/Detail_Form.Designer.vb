@@ -1,5 +1,9 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Detail_Form
     Inherits System.Windows.Forms.Form
+
+    'Windows Form 디자이너에 필요합니다.
+    Private components As System.ComponentModel.IContainer
 
     '참고: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
     '수정하려면 Windows Form 디자이너를 사용하십시오.  
@@ -2095,4 +2099,78 @@ Partial Class Detail_Form
     Friend WithEvents ModernPanel21 As ZENLENO.ModernPanel
     Friend WithEvents TX_ComplexName As ZENLENO.ModernTextBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents ModernPanel22 As ModernPanel
+    Friend WithEvents Picker_ContractAt As ModernDatePicker
+    Friend WithEvents Label26 As Label
+    Friend WithEvents ModernPanel23 As ModernPanel
+    Friend WithEvents Picker_EXPAt As ModernDatePicker
+    Friend WithEvents Label27 As Label
+    Friend WithEvents ModernPanel31 As ModernPanel
+    Friend WithEvents TX_AgencyGroup As RichTextBox
+    Friend WithEvents Label35 As Label
+    Friend WithEvents ModernPanel30 As ModernPanel
+    Friend WithEvents TX_Adfloor As ModernTextBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents ModernPanel29 As ModernPanel
+    Friend WithEvents TX_Maemul_Status As ModernTextBox
+    Friend WithEvents Label33 As Label
+    Friend WithEvents ModernPanel28 As ModernPanel
+    Friend WithEvents TX_AdPrice As ModernTextBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Pnl_Manager22 As ModernPanel
+    Friend WithEvents TX_Type_Maemul As ModernTextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents ModernPanel25 As ModernPanel
+    Friend WithEvents TX_Matching As ModernTextBox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Btn_Close As ModernTradeButton
+    Friend WithEvents Btn_Edit As ModernTradeButton
+    Friend WithEvents Btn_ini As ModernTradeButton
+    Friend WithEvents Btn_Add As ModernTradeButton
+    Friend WithEvents Pnl_Main As ModernPanel
+    Friend WithEvents ModernPanel3 As ModernPanel
+    Friend WithEvents Label3 As Label
+    Friend WithEvents CO_OwnerType1 As ModernComboBox
+    Friend WithEvents ModernPanel20 As ModernPanel
+    Friend WithEvents CO_OwnerCarrier3 As ModernComboBox
+    Friend WithEvents TX_OwnerContact3 As ModernTextBox
+    Friend WithEvents Label36 As Label
+    Friend WithEvents ModernPanel27 As ModernPanel
+    Friend WithEvents CO_OwnerType3 As ModernComboBox
+    Friend WithEvents TX_OwnerName3 As ModernTextBox
+    Friend WithEvents Label37 As Label
+    Friend WithEvents ModernPanel17 As ModernPanel
+    Friend WithEvents CO_OwnerCarrier2 As ModernComboBox
+    Friend WithEvents TX_OwnerContact2 As ModernTextBox
+    Friend WithEvents Label22 As Label
+    Friend WithEvents ModernPanel18 As ModernPanel
+    Friend WithEvents CO_OwnerType2 As ModernComboBox
+    Friend WithEvents TX_OwnerName2 As ModernTextBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents CO_OwnerCarrier1 As ModernComboBox
+    Friend WithEvents CO_ProgressStatus As ModernComboBox
+    Friend WithEvents ModernPanel13 As ModernPanel
+    Friend WithEvents ModernPanel32 As ModernPanel
+    Friend WithEvents TX_UpdateDate As ModernTextBox
+    Friend WithEvents Label38 As Label
+    Friend WithEvents ModernPanel33 As ModernPanel
+    Friend WithEvents TX_Alramexp As ModernTextBox
+    Friend WithEvents Label39 As Label
+    Friend WithEvents CO_Direction As ModernComboBox
+    Friend WithEvents CO_환산P As ModernComboBox
+    Friend WithEvents TX_Price_WulseD As ModernTextBox
+    Friend WithEvents ModernPanel35 As ModernPanel
+    Friend WithEvents Label42 As Label
+    Friend WithEvents ModernPanel34 As ModernPanel
+    Friend WithEvents Label41 As Label
+    Friend WithEvents Btn_상담내용 As ModernHoverButton
+    Friend WithEvents TX_Type As ModernTextBox
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents TX_ADMemo As RichTextBox
+    Friend WithEvents ModernPanel36 As ModernPanel
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Btn_환산계산 As ModernTradeButton
+    Friend WithEvents Btn_NaverAd_Open As ModernTradeButton
+    Friend WithEvents CO_OwnershipType As ModernComboBox
 End Class
