@@ -184,11 +184,11 @@ Public Class Client_Form
         ' 3. 검색 결과를 그리드에 바인딩 (이 함수가 모든 처리 담당)
         BindClientGridData(searchResultData)
     End Sub
-    Private Sub Btn_Search_Click(sender As Object, e As EventArgs) Handles Btn_Search_Grid.Click
+    Private Sub Btn_Search_Grid_Click(sender As Object, e As EventArgs) Handles Btn_Search_Grid.Click
         PerformSearch()
     End Sub
 
-    Private Sub TX_Search_KeyDown(sender As Object, e As KeyEventArgs) Handles TX_Search_Grid.KeyDown
+    Private Sub TX_Search_Grid_KeyDown(sender As Object, e As KeyEventArgs) Handles TX_Search_Grid.KeyDown
         ' 엔터키 입력 시 검색 실행
         If e.KeyCode = Keys.Enter Then
             PerformSearch()
@@ -501,7 +501,7 @@ Public Class Client_Form
 #End Region
 
 #Region "매물검색"
-    Private Sub Btn_SearchM_Click(sender As Object, e As EventArgs) Handles Btn_Search.Click
+    Private Sub Btn_Search_Click(sender As Object, e As EventArgs) Handles Btn_Search.Click
         ' 1. 조건 취합
         Dim selectedComplex As String = CO_Search단지.Text.Trim()
         Dim selectedMaemae As Boolean = CK_매매.Checked

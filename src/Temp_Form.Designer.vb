@@ -41,7 +41,7 @@ Partial Public Class Temp_Form
         Btn_RefreshList = New ModernHoverButton()
         Btn_Start = New ModernTradeButton()
         Btn_Stop = New ModernTradeButton()
-        ModernTradeButton1 = New ModernTradeButton()
+        Btn_Matching = New ModernTradeButton()
         Btn_단지설정 = New ModernTradeButton()
         Timer1 = New Timer(components)
         CType(SplitContainer1, ComponentModel.ISupportInitialize).BeginInit()
@@ -495,7 +495,7 @@ Partial Public Class Temp_Form
         Pnl_Action.Controls.Add(Btn_RefreshList)
         Pnl_Action.Controls.Add(Btn_Start)
         Pnl_Action.Controls.Add(Btn_Stop)
-        Pnl_Action.Controls.Add(ModernTradeButton1)
+        Pnl_Action.Controls.Add(Btn_Matching)
         Pnl_Action.Controls.Add(Btn_단지설정)
         Pnl_Action.Dock = DockStyle.Top
         Pnl_Action.Location = New Point(0, 0)
@@ -590,22 +590,22 @@ Partial Public Class Temp_Form
         Btn_Stop.TabIndex = 4
         Btn_Stop.Text = "중지"
         ' 
-        ' ModernTradeButton1
+        ' Btn_Matching
         ' 
-        ModernTradeButton1.BackColor = Color.FromArgb(CByte(203), CByte(183), CByte(159))
-        ModernTradeButton1.BorderColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
-        ModernTradeButton1.ButtonColor = Color.FromArgb(CByte(30), CByte(90), CByte(74), CByte(63))
-        ModernTradeButton1.CornerRadius = 6
-        ModernTradeButton1.Cursor = Cursors.Hand
-        ModernTradeButton1.Font = New Font("Pretendard", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
-        ModernTradeButton1.ForeColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
-        ModernTradeButton1.IsRunning = False
-        ModernTradeButton1.Location = New Point(526, 8)
-        ModernTradeButton1.Name = "ModernTradeButton1"
-        ModernTradeButton1.PulseDotColor = Color.FromArgb(CByte(0), CByte(200), CByte(150))
-        ModernTradeButton1.Size = New Size(70, 28)
-        ModernTradeButton1.TabIndex = 5
-        ModernTradeButton1.Text = "매칭"
+        Btn_Matching.BackColor = Color.FromArgb(CByte(203), CByte(183), CByte(159))
+        Btn_Matching.BorderColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
+        Btn_Matching.ButtonColor = Color.FromArgb(CByte(30), CByte(90), CByte(74), CByte(63))
+        Btn_Matching.CornerRadius = 6
+        Btn_Matching.Cursor = Cursors.Hand
+        Btn_Matching.Font = New Font("Pretendard", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
+        Btn_Matching.ForeColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
+        Btn_Matching.IsRunning = False
+        Btn_Matching.Location = New Point(526, 8)
+        Btn_Matching.Name = "Btn_Matching"
+        Btn_Matching.PulseDotColor = Color.FromArgb(CByte(0), CByte(200), CByte(150))
+        Btn_Matching.Size = New Size(70, 28)
+        Btn_Matching.TabIndex = 5
+        Btn_Matching.Text = "매칭"
         ' 
         ' Btn_단지설정
         ' 

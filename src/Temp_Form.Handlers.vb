@@ -65,14 +65,14 @@ Partial Public Class Temp_Form
         Return ""
     End Function
 
-    Private Sub Btn_Save_Click(sender As Object, e As EventArgs) Handles Btn_단지설정.Click
+    Private Sub Btn_단지설정_Click(sender As Object, e As EventArgs) Handles Btn_단지설정.Click
         Danji_Form.Show()
     End Sub
     Private Sub Btn_Stop_Click(sender As Object, e As EventArgs) Handles Btn_Stop.Click
         검색중 = False
     End Sub
 
-    Private Sub ModernHoverButton1_Click(sender As Object, e As EventArgs) Handles Btn_RefreshList.Click
+    Private Sub Btn_RefreshList_Click(sender As Object, e As EventArgs) Handles Btn_RefreshList.Click
 
         ' After a reload, the grid search text is cleared so it no longer appears to filter the
         ' new data.

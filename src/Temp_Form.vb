@@ -40,7 +40,7 @@ Partial Public Class Temp_Form
     Friend WithEvents ModernPanel1 As ModernPanel
     Friend WithEvents TX_Search_Grid As TextBox
     Friend WithEvents Btn_Search_Grid As ModernHoverButton
-    Friend WithEvents ModernTradeButton1 As ModernTradeButton
+    Friend WithEvents Btn_Matching As ModernTradeButton
 
     Private sortAscending As Boolean = True
 

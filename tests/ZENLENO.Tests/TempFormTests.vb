@@ -221,7 +221,7 @@ Public Class TempFormTests
         Dim f = OpenTemp()
         UiThread.Run(Sub()
                          f.CO_Search단지.SelectedItem = "한빛아파트"
-                         f.ModernTradeButton1.PerformClick()
+                         f.Btn_Matching.PerformClick()
                      End Sub)
         Assert.True(UiThread.WaitFor(Function() dbManager.GetPropertyById(props(0).ID).Matching = "O"))
         Dim ads = DB_Module.GetRealEstateListByComplex("한빛아파트").OrderBy(Function(a) a.Building).ToList()
