@@ -665,15 +665,15 @@ Partial Public Class Detail_Form
     Function 환산계산(환산퍼센트 As Double) As Integer
         '--- 계산 식 적용 ---
         ' 환산보증금 = 보증금액 + (월세금액 * (1000 / 환산율))
-        Dim p_m As Integer = CInt(TX_Price_Wulse.Text.Trim())
-        Dim p_w As Integer = CInt(TX_Price_WulseD.Text.Trim())
+        Dim 보증금액 As Integer = CInt(TX_Price_Wulse.Text.Trim())
+        Dim 월세금액 As Integer = CInt(TX_Price_WulseD.Text.Trim())
         ' A rate of zero or below returns the deposit alone, which avoids dividing by zero.
         If 환산퍼센트 <= 0 Then
-            환산계산 = p_m
+            환산계산 = 보증금액
         Else
             Dim multiplier As Double = 1000 / 환산퍼센트
-            Dim convertedMoney As Integer = CInt(Math.Round((p_w * multiplier), 0))
-            환산계산 = (p_m + convertedMoney)
+            Dim convertedMoney As Integer = CInt(Math.Round((월세금액 * multiplier), 0))
+            환산계산 = (보증금액 + convertedMoney)
         End If
 
     End Function
@@ -701,12 +701,12 @@ Partial Public Class Detail_Form
             Dim totalConvertedValue As Double = CDbl(TX_ConvertedPercent.Text.Trim())
 
             ' 3. 입력된 값에 따라 계산 분기 (각 값이 비어있는지 여부)
-            Dim deposit As Boolean = String.IsNullOrWhiteSpace(TX_Price_Wulse.Text)
-            Dim rent As Boolean = String.IsNullOrWhiteSpace(TX_Price_WulseD.Text)
+            Dim depositBlank As Boolean = String.IsNullOrWhiteSpace(TX_Price_Wulse.Text)
+            Dim rentBlank As Boolean = String.IsNullOrWhiteSpace(TX_Price_WulseD.Text)
 
             ' Exactly one of deposit or rent must be blank; that blank field is the one computed.
             ' A deposit larger than the total gives a negative rent, and nothing limits it.
-            If deposit AndAlso Not rent Then
+            If depositBlank AndAlso Not rentBlank Then
                 ' --- 보증금 계산 (보증금이 비어있을 경우) ---
                 ' 공식: 보증금 = 환산금 - (월세 * 곱) ; 곱 = (1000 / 환산율)
                 Dim rentValue As Double = CDbl(TX_Price_WulseD.Text.Trim())
@@ -714,7 +714,7 @@ Partial Public Class Detail_Form
                 TX_Price_Wulse.Text = calculatedDeposit.ToString()
                 MessageBox.Show("보증금이 계산되었습니다.", "계산 완료")
 
-            ElseIf rent AndAlso Not deposit Then
+            ElseIf rentBlank AndAlso Not depositBlank Then
                 ' --- 월세 계산 (월세가 비어있을 경우) ---
                 ' 공식: 월세 = (환산금 - 보증금) / 곱 ; 곱 = (1000 / 환산율)
                 Dim depositValue As Double = CDbl(TX_Price_Wulse.Text.Trim())
@@ -722,7 +722,7 @@ Partial Public Class Detail_Form
                 TX_Price_WulseD.Text = calculatedRent.ToString()
                 MessageBox.Show("월세가 계산되었습니다.", "계산 완료")
 
-            ElseIf deposit AndAlso rent Then
+            ElseIf depositBlank AndAlso rentBlank Then
                 MessageBox.Show("보증금과 월세 중 하나는 입력되어 있어야 역계산이 가능합니다.", "알림")
             Else
                 MessageBox.Show("보증금과 월세가 모두 입력되어 있습니다. 역계산할 항목을 지우고 다시 눌러주세요.", "알림")
@@ -740,7 +740,7 @@ Partial Public Class Detail_Form
 
         Try
             ' 현재 매물 ID
-            Dim dc = TargetID.ToString()
+            Dim currentID = TargetID.ToString()
             ' 단지명으로 네이버 매물 로드
             Dim cname As String = TX_ComplexName.Text.Trim()
 
@@ -753,17 +753,17 @@ Partial Public Class Detail_Form
             End If
 
             ' 단지명으로 네이버 매물 전체 로드 후, NatchingID에 현재 ID가 포함된 첫 번째 매물 찾기
-            Dim NAL As List(Of RealEstateModel) = GetRealEstateListByComplex(cname)
+            Dim naverAds As List(Of RealEstateModel) = GetRealEstateListByComplex(cname)
             ' NatchingID is a comma-separated list of IDs compared element by element. "1" does
             ' not match "12", and an entry with a space around it, such as " 12", does not match
             ' either. The first listing that matches wins.
-            Dim matched = NAL.FirstOrDefault(Function(re) Not String.IsNullOrWhiteSpace(re.NatchingID) AndAlso re.NatchingID.Split(","c).Contains(dc))
+            Dim matched = naverAds.FirstOrDefault(Function(re) Not String.IsNullOrWhiteSpace(re.NatchingID) AndAlso re.NatchingID.Split(","c).Contains(currentID))
 
             If matched IsNot Nothing Then
                 ' 매칭된 광고 매물이 있으면 네이버 상세 폼 오픈
-                Dim ND As New NDetail_Form()
-                ND.SetDetailData(matched)
-                ND.Show()
+                Dim detailForm As New NDetail_Form()
+                detailForm.SetDetailData(matched)
+                detailForm.Show()
             Else
                 MessageBox.Show("이 매물과 매칭된 네이버 부동산 광고가 없습니다." & vbCrLf &
                             "(또는 아직 매칭 작업을 돌리지 않았습니다.)", "알림",

@@ -87,14 +87,14 @@ Module Func_Module
         End If
 
         ' Several threads may append to the same day file, and the lock keeps each line whole.
-        SyncLock fileLockL
+        SyncLock logFileLock
             f = My.Computer.FileSystem.OpenTextFileWriter(파일경로, True)
             f.WriteLine(로그문)
             f.Close()
         End SyncLock
 
     End Sub
-    Private ReadOnly fileLockL As New Object
+    Private ReadOnly logFileLock As New Object
 
     Sub AddLog(text As String)
 

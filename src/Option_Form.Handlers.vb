@@ -39,7 +39,7 @@ Partial Public Class Option_Form
         Set_Option.Execution_Time = Execution_Time
 
         ' 4. 텍스트박스 및 콤보박스 업데이트 (회사명, 폰트 등)
-        Set_Option.CompanyName = TX_ComplexName.Text.Trim
+        Set_Option.CompanyName = TX_CompanyName.Text.Trim
         Set_Option.UserName = TX_UserName.Text.Trim
         Set_Option.ListFont = CO_Font.Text.Trim
         Dim fontSize As Integer

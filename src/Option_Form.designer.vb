@@ -13,7 +13,7 @@ Partial Class Option_Form
         Pnl_Main = New ModernPanel()
         ModernPanel3 = New ModernPanel()
         Label3 = New Label()
-        TX_ComplexName = New ModernTextBox()
+        TX_CompanyName = New ModernTextBox()
         ModernPanel2 = New ModernPanel()
         Label4 = New Label()
         TX_UserName = New ModernTextBox()
@@ -201,7 +201,7 @@ Partial Class Option_Form
         ModernPanel3.BorderColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
         ModernPanel3.BorderThickness = 1
         ModernPanel3.Controls.Add(Label3)
-        ModernPanel3.Controls.Add(TX_ComplexName)
+        ModernPanel3.Controls.Add(TX_CompanyName)
         ModernPanel3.CornerRadius = 7
         ModernPanel3.ForeColor = Color.Black
         ModernPanel3.Location = New Point(10, 10)
@@ -219,18 +219,18 @@ Partial Class Option_Form
         Label3.TabIndex = 0
         Label3.Text = "업체명"
         ' 
-        ' TX_ComplexName
+        ' TX_CompanyName
         ' 
-        TX_ComplexName.BackColor = Color.Transparent
-        TX_ComplexName.BorderColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
-        TX_ComplexName.CornerRadius = 4
-        TX_ComplexName.Font = New Font("굴림", 9F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
-        TX_ComplexName.ForeColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
-        TX_ComplexName.InnerBackColor = Color.FromArgb(CByte(230), CByte(214), CByte(195))
-        TX_ComplexName.Location = New Point(70, 5)
-        TX_ComplexName.Name = "TX_ComplexName"
-        TX_ComplexName.Size = New Size(180, 24)
-        TX_ComplexName.TabIndex = 1
+        TX_CompanyName.BackColor = Color.Transparent
+        TX_CompanyName.BorderColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
+        TX_CompanyName.CornerRadius = 4
+        TX_CompanyName.Font = New Font("굴림", 9F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
+        TX_CompanyName.ForeColor = Color.FromArgb(CByte(90), CByte(74), CByte(63))
+        TX_CompanyName.InnerBackColor = Color.FromArgb(CByte(230), CByte(214), CByte(195))
+        TX_CompanyName.Location = New Point(70, 5)
+        TX_CompanyName.Name = "TX_CompanyName"
+        TX_CompanyName.Size = New Size(180, 24)
+        TX_CompanyName.TabIndex = 1
         ' 
         ' ModernPanel2
         ' 
@@ -1878,7 +1878,7 @@ Partial Class Option_Form
     Friend WithEvents Btn_END As ModernHoverButton
     Friend WithEvents Btn_Mini As ModernHoverButton
     Friend WithEvents ModernPanel3 As ModernPanel
-    Friend WithEvents TX_ComplexName As ModernTextBox
+    Friend WithEvents TX_CompanyName As ModernTextBox
     Friend WithEvents Label3 As Label
     Friend WithEvents ModernPanel1 As ModernPanel
     Friend WithEvents Label1 As Label

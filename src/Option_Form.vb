@@ -55,7 +55,7 @@ Partial Public Class Option_Form
         ' A Nothing value leaves the control's current text unchanged. An empty string still
         ' replaces it.
         If Not Set_Option.CompanyName Is Nothing Then
-            TX_ComplexName.Text = Set_Option.CompanyName
+            TX_CompanyName.Text = Set_Option.CompanyName
         End If
 
         If Not Set_Option.UserName Is Nothing Then

@@ -99,13 +99,13 @@ Public Class Splash_Form
 
                         LB_Status.Text = "로컬 API 서버를 백그라운드에서 구동합니다..."
 
-                        Dim serverFileInfo As New ProcessStartInfo()
-                        serverFileInfo.FileName = serverExePath
-                        serverFileInfo.WorkingDirectory = dbDir
-                        serverFileInfo.Verb = "runas"
+                        Dim serverStartInfo As New ProcessStartInfo()
+                        serverStartInfo.FileName = serverExePath
+                        serverStartInfo.WorkingDirectory = dbDir
+                        serverStartInfo.Verb = "runas"
 
                         Try
-                            Process.Start(serverFileInfo)
+                            Process.Start(serverStartInfo)
                         Catch ex As Exception
                             MsgBox("서버 구동을 위해 권한 허용이 필요합니다. 프로그램을 다시 실행해주세요.")
                             SendLogOut()

@@ -101,9 +101,9 @@ Partial Public Class Temp_Form
     Private Sub Btn_Search_Grid_Click(sender As Object, e As EventArgs) Handles Btn_Search_Grid.Click
         Dim searchType As String = CO_SearchType.Text.Trim()
         Dim searchText As String = TX_Search_Grid.Text.Trim()
-        Dim solist As String = CO_Search단지.Text.Trim()
+        Dim complexName As String = CO_Search단지.Text.Trim()
 
-        DB_Module.LoadRealEstateData(solist, searchType, searchText)
+        DB_Module.LoadRealEstateData(complexName, searchType, searchText)
 
     End Sub
 

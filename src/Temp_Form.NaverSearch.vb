@@ -74,7 +74,7 @@ Partial Public Class Temp_Form
                                     MessageBox.Show("스크롤 동작 중 문제가 발생했습니다.")
                                     Continue For
                                 End If
-                                Dim validList As List(Of RealEstateModel) = Await ScrapeRealEstateDataAsync2()
+                                Dim validList As List(Of RealEstateModel) = Await ScrapeRealEstateDataAsync()
                                 If 검색중 Then
                                     ' 광고/확인매물 is_new 체크
                                     If 검색등록 IsNot Nothing AndAlso 검색등록.Count > 0 Then

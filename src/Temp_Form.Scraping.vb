@@ -12,11 +12,11 @@ Partial Public Class Temp_Form
     ''' <summary>
     ''' JS로 매물 카드 펼치기/접기 -> 추출
     ''' </summary>
-    Public Async Function ScrapeRealEstateDataAsync2() As Task(Of List(Of RealEstateModel))
+    Public Async Function ScrapeRealEstateDataAsync() As Task(Of List(Of RealEstateModel))
         Dim allData As New List(Of RealEstateModel)
 
         ' Every record from this run shares one timestamp.
-        Dim log_date As String = Date.Now.ToString("yyyy-MM-dd HH:mm:ss")
+        Dim checkedTime As String = Date.Now.ToString("yyyy-MM-dd HH:mm:ss")
 
         Try
 
@@ -115,15 +115,15 @@ Partial Public Class Temp_Form
                     ' Each card gets a new GUID, so the same listing scraped twice gets two
                     ' different IDs.
                     currentGroup.GroupID = Guid.NewGuid.ToString
-                    currentGroup.CheckedTime = log_date
+                    currentGroup.CheckedTime = checkedTime
                     currentGroup.Natchingflag = False
                     currentGroup.NatchingID = ""
 
                     ' Only the first two space-separated words are kept, as ComplexName and
                     ' Building. Any further words are dropped.
-                    Dim betstr As String = GetStringBetween(cardHtml, "__name"">", "<")
-                    If betstr <> "" Then
-                        Dim sp() As String = betstr.Split(New String() {" "}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim cardName As String = GetStringBetween(cardHtml, "__name"">", "<")
+                    If cardName <> "" Then
+                        Dim sp() As String = cardName.Split(New String() {" "}, StringSplitOptions.RemoveEmptyEntries)
                         If sp.Length > 0 Then currentGroup.ComplexName = sp(0)
                         If sp.Length > 1 Then currentGroup.Building = sp(1)
                     End If
@@ -327,8 +327,7 @@ Partial Public Class Temp_Form
             Dim keepScrolling As Boolean = True
             Dim stableCount As Integer = 0
             Dim maxStableChecks As Integer = 5 ' 높이가 5번 연속 변하지 않으면 완료로 간주
-            ' This holds the last scroll height, not an item count.
-            Dim lastLoadedCount As Integer = 0 ' 가장 최근에 확인한 스크롤 높이를 저장
+            Dim lastHeight As Integer = 0 ' 가장 최근에 확인한 스크롤 높이를 저장
 
 
             Do While keepScrolling
@@ -363,7 +362,7 @@ Partial Public Class Temp_Form
                     ' A height of 0 means no visible scroller was found. It resets the count
                     ' instead of counting as stable, so only a clear of the flag ends the loop in
                     ' that case.
-                    If currentHeight > 0 AndAlso currentHeight = lastLoadedCount Then
+                    If currentHeight > 0 AndAlso currentHeight = lastHeight Then
                         ' 이전 확인 때와 높이가 같다면, 안정성 카운트 증가
                         stableCount += 1
                         ' The waits grow as 500, 1000, 1500, 2000 and 2500 ms, so finishing takes
@@ -373,7 +372,7 @@ Partial Public Class Temp_Form
                         ' 높이가 변했다면, 아직 로딩 중인 것
                         stableCount = 0
                         ' 마지막으로 확인한 높이를 갱신
-                        lastLoadedCount = currentHeight
+                        lastHeight = currentHeight
                         Await Task.Delay(500) ' 짧게 한 번 더 대기
                     End If
 

@@ -48,7 +48,7 @@ Public Class OptionFormTests
                              f.CK_Header_20.Checked = False
                              f.CK_동작시간_7.Checked = True
                              f.CK_동작시간_23.Checked = True
-                             f.TX_ComplexName.Text = "한빛부동산"
+                             f.TX_CompanyName.Text = "한빛부동산"
                              f.TX_UserName.Text = "김담당"
                              f.CO_Font.Text = "굴림"
                              f.CO_F_Size.Text = "12"
@@ -76,7 +76,7 @@ Public Class OptionFormTests
                              Assert.True(g.CK_Header_0.Checked)
                              Assert.True(g.CK_동작시간_23.Checked)
                              Assert.False(g.CK_동작시간_0.Checked)
-                             Assert.Equal("한빛부동산", g.TX_ComplexName.Text)
+                             Assert.Equal("한빛부동산", g.TX_CompanyName.Text)
                              Assert.Equal("김담당", g.TX_UserName.Text)
                              Assert.Equal("굴림", g.CO_Font.Text)
                              Assert.Equal("12", g.CO_F_Size.Text)
