@@ -422,9 +422,9 @@ Public Class FMPropertyTree
         Dim totalHeight = _visibleNodes.Count * _NodeHeight + 16
         ' The thumb length matches the visible fraction of the content, with a 30px minimum. For
         ' example, a track of 392, a height of 400 and a total of 736 give 392 × 400 / 736 ≈ 213.
-        Dim thumbH = Math.Max(30, CInt(trackHeight * (CDbl(Me.Height) / totalHeight)))
+        Dim thumbH = Math.Max(30, CInt(trackHeight * (Me.Height / totalHeight)))
         ' This is only called when _maxScroll > 0, so the division is never by zero.
-        Dim ratio = CDbl(_scrollValue) / CDbl(_maxScroll)
+        Dim ratio = _scrollValue / _maxScroll
         Dim thumbY = trackTop + CInt(ratio * (trackHeight - thumbH))
 
         ' The hit rectangle is 2px wider on each side than the painted thumb, to make grabbing
@@ -495,7 +495,7 @@ Public Class FMPropertyTree
             ' example, with a track of 392 and a thumb of 213, y - 4 = 89.5 gives a ratio of 0.5
             ' and a scroll of 168 when _maxScroll is 336.
             y = Math.Max(4, Math.Min(y, 4 + trackHeight - thumbH))
-            Dim ratio = CDbl(y - 4) / CDbl(trackHeight - thumbH)
+            Dim ratio = (y - 4) / (trackHeight - thumbH)
             _scrollValue = CInt(ratio * _maxScroll)
 
             Invalidate()

@@ -109,7 +109,7 @@ Module Func_Module
             Try
                 ' The newest line is always inserted at index 0. The list is cleared once it holds
                 ' more than 1000 lines, so it never exceeds 1001.
-                If Math.Abs(Temp_Form.Log_Box.Items.Count) > 1000 Then
+                If Temp_Form.Log_Box.Items.Count > 1000 Then
                     Temp_Form.Log_Box.Items.Clear()
                 End If
                 Temp_Form.Log_Box.Items.Insert(0, s)

@@ -256,7 +256,7 @@ Public Class ModernHoverButton
 
     Private Sub UpdateRegion()
         If Me.Width <= 0 OrElse Me.Height <= 0 Then Return
-        Dim rect As New RectangleF(0.0F, 0.0F, CType(Me.Width, Single), CType(Me.Height, Single))
+        Dim rect As New RectangleF(0.0F, 0.0F, Me.Width, Me.Height)
         Using path As GraphicsPath = GetRoundedRectPath(rect, _cornerRadius)
             Dim oldRegion = Me.Region
             Me.Region = New Region(path)
@@ -296,7 +296,7 @@ Public Class ModernHoverButton
         g.SmoothingMode = SmoothingMode.AntiAlias
         g.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
 
-        Dim rect As New RectangleF(0.0F, 0.0F, CType(Me.Width, Single), CType(Me.Height, Single))
+        Dim rect As New RectangleF(0.0F, 0.0F, Me.Width, Me.Height)
         ' Hover replaces all three colors together. Pressing does not change the colors; it only
         ' adds the overlay below.
         Dim currentBackColor As Color = If(_isHovered, _hoverBackColor, _normalBackColor)

@@ -184,7 +184,7 @@ Public Class ModernTradeButton
         ' A zero-size control keeps its previous Region.
         If Me.Width <= 0 OrElse Me.Height <= 0 Then Return
 
-        Dim rect As New RectangleF(0.0F, 0.0F, CType(Me.Width, Single), CType(Me.Height, Single))
+        Dim rect As New RectangleF(0.0F, 0.0F, Me.Width, Me.Height)
         Using path As Drawing2D.GraphicsPath = GetRoundedRectPath(rect, _cornerRadius)
             Dim oldRegion = Me.Region
             Me.Region = New Region(path)
@@ -224,7 +224,7 @@ Public Class ModernTradeButton
         g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         g.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
 
-        Dim rect As New RectangleF(0.0F, 0.0F, CType(Me.Width, Single), CType(Me.Height, Single))
+        Dim rect As New RectangleF(0.0F, 0.0F, Me.Width, Me.Height)
 
         ' 펄스 애니메이션 계산 (0.0 ~ 1.0)
         Dim glowRatio As Double = 0

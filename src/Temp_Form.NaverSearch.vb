@@ -86,7 +86,7 @@ Partial Public Class Temp_Form
 
                                             Else
                                                 For Each info In item.Details
-                                                    info.IsNewAd = 1
+                                                    info.IsNewAd = True
                                                 Next
                                             End If
                                         Next
@@ -95,7 +95,7 @@ Partial Public Class Temp_Form
                                         ' new.
                                         For Each item In validList
                                             For Each info In item.Details
-                                                info.IsNewAd = 1
+                                                info.IsNewAd = True
                                             Next
                                         Next
                                     End If
@@ -161,17 +161,15 @@ Partial Public Class Temp_Form
     ''' </summary>
     Private Async Function WaitSearchBox() As Task
 
-        Dim result As String
         Dim readyState As String
 
         Do
-            result = Await Web_Browser.ExecuteScriptAsync("
+            readyState = Await Web_Browser.ExecuteScriptAsync("
                 document.querySelector('input')
                     ? 'OK'
                     : 'WAIT';
             ")
 
-            readyState = result
             ' ExecuteScriptAsync returns JSON, so a string result arrives quoted: "\"OK\"" becomes
             ' OK.
             readyState = readyState.Replace("""", "")
@@ -186,14 +184,12 @@ Partial Public Class Temp_Form
 
     Private Async Function WaitUntilPageReady() As Task
 
-        Dim result As String
         Dim readyState As String
 
         ' 페이지 DOM 준비
         Do
-            result = Await Web_Browser.ExecuteScriptAsync("document.readyState")
+            readyState = Await Web_Browser.ExecuteScriptAsync("document.readyState")
 
-            readyState = result
             readyState = readyState.Replace("""", "")
 
 
