@@ -18,7 +18,7 @@ Public Class ClientDatabaseManager
     Public Sub InitializeDatabase()
     End Sub
 
-    ' 2. Insert (매수/매도 매물 등록) 클라이언트 - API로 변경
+    ' Insert (매수/매도 매물 등록) 클라이언트
     Public Sub InsertClient(model As ClientModel)
         ApiClientManager.PostData("clients/add", model)
     End Sub
@@ -33,14 +33,14 @@ Public Class ClientDatabaseManager
         Dim req = New With {.id = id}
         ApiClientManager.PostData("clients/delete", req)
     End Sub
-    ' 3. 단일 ID로 매물 정보 불러오기 (GET 요청)
+    ' 단일 ID로 매물 정보 불러오기 (GET 요청)
     Public Function GetClientById(id As Integer) As ClientModel
         ' GetData<ClientModel>(주소)를 호출하면 서버에서 보낸 JSON을 객체로 변환해줍니다.
         Return ApiClientManager.GetData(Of ClientModel)($"clients/get?id={id}")
     End Function
 
 
-    ' 5. 핵심 검색 쿼리
+    ' 핵심 검색 쿼리
     Public Function SearchClients(clientType As String, keyword As String) As DataTable
         ' Uri.EscapeDataString throws ArgumentNullException on Nothing. That happens outside
         ' ApiClientManager's Try, so neither argument may be Nothing.

@@ -42,7 +42,7 @@ Public Class DatabaseManager
         ApiClientManager.PostData("properties/add", model)
     End Sub
 
-    ' 매물 업데이트 (기존 로직에서 API 통신으로 변경)
+    ' 매물 업데이트
     Public Sub UpdateProperty(model As PropertyModel)
         ' ApiClientManager를 통해 서버의 UpdateProperty로 데이터 전송
         ApiClientManager.PostData("properties/update", model)
@@ -67,7 +67,7 @@ Public Class DatabaseManager
         Return ApiClientManager.GetData(Of Integer)(path)
     End Function
 
-    ' 4. 매물 상세 검색 (통합 검색 API 변경)
+    ' 매물 상세 검색 (통합 검색)
     Public Function SearchAllProperties(propertyType As String, complexName As String, pyeong As String, searchType As String, keyword As String) As DataTable
         Dim path = $"properties/searchall?type={Uri.EscapeDataString(propertyType)}&complex={Uri.EscapeDataString(complexName)}&pyeong={Uri.EscapeDataString(pyeong)}&searchType={Uri.EscapeDataString(searchType)}&keyword={Uri.EscapeDataString(keyword)}"
         Dim result = ApiClientManager.GetData(Of DataTable)(path)
@@ -75,7 +75,7 @@ Public Class DatabaseManager
         Return If(result, New DataTable())
     End Function
 
-    ' 53. 즐겨찾기 토글 (API 호출로 변경)
+    ' 즐겨찾기 토글
     Public Sub UpdateFavoriteStatus(propertyID As Integer, isFavorite As String)
         Dim req = New With {
             .ID = propertyID,
@@ -85,7 +85,7 @@ Public Class DatabaseManager
     End Sub
 
 
-    ' 66. 단지명으로 매물 목록 조회
+    ' 단지명으로 매물 목록 조회
     Public Function GetPropertyListByComplex(complexName As String) As List(Of PropertyModel)
         Dim path = $"properties/getbycomplex?complex={Uri.EscapeDataString(complexName)}"
         Dim result = ApiClientManager.GetData(Of List(Of PropertyModel))(path)
@@ -119,7 +119,7 @@ Public Class DatabaseManager
         ApiClientManager.PostData("properties/linkownersbulk", updateMap)
     End Sub
 
-    ' 69. '상세검색 (기존 방식)'을 위한 쿼리 ('포함/제외' 조건으로 검색)
+    ' '상세검색'을 위한 쿼리 ('포함/제외' 조건으로 검색)
     Public Function SearchPropertiesForMatch(
         complexName As String,
         isMaemae As Boolean, minMae As Long, maxMae As Long, isMaeMaxUnlimited As Boolean,
@@ -171,7 +171,7 @@ Public Class DatabaseManager
             ' 1. 기본 SQL 구문
             Dim sql As String = "SELECT DISTINCT 시도명 FROM TB_ADDRESS"
 
-            ' 2. 입력된 문자열이 없으면 전체 목록 조회 (기존 유지)
+            ' 2. 입력된 문자열이 없으면 전체 목록 조회
             If String.IsNullOrEmpty(searchKeyword) Then
                 ' An empty keyword returns every distinct province, sorted by name.
                 sql &= " ORDER BY 시도명"

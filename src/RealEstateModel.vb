@@ -21,7 +21,7 @@ Public Class RealEstateModel
     ' 상세 데이터 리스트
     Public Property Details As New List(Of RealEstateDetailModel)
 
-    ' [No.7] 화면 표시용 데이터
+    ' 화면 표시용 데이터
     Public ReadOnly Property Display_Type As String
         Get
             ' The count appears only for two or more details, e.g. three details give "Type

@@ -20,10 +20,6 @@ Public Class Splash_Form
         Dim serverExePath As String = Path.Combine(dbDir, "ZENLENO_Server.exe")
 
         Try
-            ' ==========================================
-            ' [Phase 1] 
-            ' ==========================================
-
             If Not Directory.Exists(dbDir) And 유저직급 <> "하부회원" Then
                 LB_Status.Text = "DB 환경 구성을 위해 서버 파일을 다운로드 중입니다... (0%)"
                 ProgressBar1.Style = ProgressBarStyle.Blocks
@@ -86,10 +82,6 @@ Public Class Splash_Form
 
             End If
 
-            ' ==========================================
-            ' [Phase 2] 
-            ' ==========================================
-
             If 유저직급 <> "하부회원" Then
                 Dim processes = Process.GetProcessesByName("ZENLENO_Server")
                 If processes.Length > 0 Then
@@ -121,10 +113,6 @@ Public Class Splash_Form
                     End If
                 End If
             End If
-
-            ' ==========================================
-            ' [Phase 3] 
-            ' ==========================================
 
             LB_Status.Text = "서버 통신 상태를 확인 중입니다..."
             ProgressBar1.Style = ProgressBarStyle.Marquee

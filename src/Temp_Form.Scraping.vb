@@ -48,11 +48,10 @@ Partial Public Class Temp_Form
 
                 Dim i As Integer
 
-                ' --- for문을 사용하여 안정적으로 반복 ---
                 For i = 0 To cnt - 1
                     Me.ProgressBar1.Value = i + 1
 
-                    ' --- 1. 아코디언 펼치기/접기 로직 ---
+                    ' --- 아코디언 펼치기/접기 로직 ---
                     script = $"
             (function() {{
                 var idx = {i};
