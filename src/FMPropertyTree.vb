@@ -400,12 +400,10 @@ Public Class FMPropertyTree
                     End Using
                 End Using
 
-                Dim sfOp As New StringFormat() With {
+                Using sf As New StringFormat() With {
                 .Alignment = StringAlignment.Center,
                 .LineAlignment = StringAlignment.Center
             }
-
-                Using sf = sfOp
                     Using fgbrush = New SolidBrush(_BadgeForeColor)
                         g.DrawString(countStr, boldFont, fgbrush, New Rectangle(bx, by, bWidth, bHeight), sf)
                     End Using
